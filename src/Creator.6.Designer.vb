@@ -1,0 +1,4 @@
+Partial Class Creator
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class PlayerTrader
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class TeamSelect
+    Inherits System.Windows.Forms.Form
+
+End Class
