@@ -473,18 +473,6 @@ Partial Public Class GameScreen
 
 
     ''' <summary>
-    ''' A device handle of IntPtr.Zero is taken by winmm as device identifier 0.
-    ''' </summary>
-    <DllImport("winmm.dll", EntryPoint:="waveOutSetVolume")>
-    Private Shared Function waveOutSetVolume(ByVal hwo As IntPtr, ByVal dwVolume As UInteger) As UInteger
-    End Function
-
-    <DllImport("winmm.dll", EntryPoint:="waveOutGetVolume")>
-    Private Shared Function waveOutGetVolume(ByVal hwo As IntPtr, ByRef pdwVolume As UInteger) As UInteger
-    End Function
-
-
-    ''' <summary>
     ''' Reads only the left channel of waveform device 0 and returns it as a percentage from 0 to
     ''' 100.
     ''' </summary>

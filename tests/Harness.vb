@@ -1,0 +1,143 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs test code on one thread that owns every form (My.Forms default instances are kept per
+''' thread), answers the modal dialogs the program opens, and writes the team files tests use.
+''' </summary>
+Friend Module Harness
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private uiThread As Thread
+    Private ReadOnly replies As New Queue(Of String)
+    Private answerer As Windows.Forms.Timer
+    Friend ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "pelnorix-tests")).FullName
+
+    ''' <summary>Runs act on the UI thread and rethrows what it throws.</summary>
+    Sub UI(act As Action)
+        SyncLock work
+            If uiThread Is Nothing Then
+                uiThread = New Thread(Sub()
+                                          For Each a In work.GetConsumingEnumerable()
+                                              a()
+                                          Next
+                                      End Sub)
+                uiThread.IsBackground = True
+                uiThread.SetApartmentState(ApartmentState.STA)
+                uiThread.Start()
+            End If
+        End SyncLock
+        Dim failure As Exception = Nothing
+        Using done As New ManualResetEventSlim()
+            work.Add(Sub()
+                         Try
+                             act()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             replies.Clear()
+                             For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                                 f.Dispose()
+                             Next
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
+        If failure IsNot Nothing Then
+            If TypeOf failure Is TargetInvocationException Then failure = failure.InnerException
+            Throw New Exception(failure.Message, failure)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Queues the answers to the next modal dialogs, in order: a file path for a file dialog,
+    ''' a button caption (such as "Yes" or "OK") for a message box.
+    ''' </summary>
+    Sub Answer(ParamArray answers() As String)
+        For Each a In answers
+            replies.Enqueue(a)
+        Next
+        If answerer Is Nothing Then
+            answerer = New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler answerer.Tick, AddressOf AnswerOpenDialog
+        End If
+        answerer.Start()
+    End Sub
+
+    Private Sub AnswerOpenDialog(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal Or replies.Count = 0 Then Continue For
+            Dim reply = replies.Dequeue()
+            Dim owner = TryCast(Field(f, "owner"), FileDialog)
+            If owner IsNot Nothing Then
+                CType(Field(owner, "fileNameComboBox"), ComboBox).Text = reply
+                CType(Field(owner, "openSaveButton"), Button).PerformClick()
+            Else
+                Dim buttons = Descendants(f).OfType(Of Button)()
+                buttons.First(Function(b) b.Text.Replace("&", "") = reply).PerformClick()
+            End If
+            Exit For
+        Next
+    End Sub
+
+    Private Function Field(o As Object, name As String) As Object
+        Dim t = o.GetType()
+        Do While t IsNot Nothing
+            Dim fi = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+            If fi IsNot Nothing Then Return fi.GetValue(o)
+            t = t.BaseType
+        Loop
+        Return Nothing
+    End Function
+
+    Function Descendants(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
+
+    ''' <summary>Raises a control's Click event, as a user's click would, shown or not.</summary>
+    Sub Click(c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Calls a form's private method, such as an event handler with no Handles clause.</summary>
+    Function Invoke(o As Object, name As String, ParamArray args() As Object) As Object
+        Return o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(o, args)
+    End Function
+
+    ''' <summary>
+    ''' A game screen loaded with two written teams, each starting its first goalie.
+    ''' </summary>
+    Function NewGame() As GameScreen
+        vraw = String.Concat(File.ReadAllLines(TeamFile("visitors.pelnorix", "Visitors", "VIS"))).Split(","c)
+        hraw = String.Concat(File.ReadAllLines(TeamFile("home.pelnorix", "Homers", "HOM"))).Split(","c)
+        vostatus = New String(9) {} : vdstatus = New String(9) {} : hostatus = New String(9) {} : hdstatus = New String(9) {}
+        vgstatus = New String(2) {} : hgstatus = New String(2) {}
+        Dim pick = Global.BrasaDex.My.MyProject.Forms.TeamSelect
+        pick.vg1startbox.Checked = True
+        pick.hg1startbox.Checked = True
+        Dim game = Global.BrasaDex.My.MyProject.Forms.GameScreen
+        Invoke(game, "GameScreen_Load", Nothing, EventArgs.Empty)
+        Return game
+    End Function
+
+    ''' <summary>
+    ''' Writes a valid 158-field team file: ten forwards and ten defence on four lines of five,
+    ''' three goalies, every line ending with a comma.
+    ''' </summary>
+    Function TeamFile(fileName As String, team As String, abbr As String) As String
+        Dim lines As New List(Of String) From {team & "," & abbr & ",TL," & team & " Arena,82,",
+            "255,255,255,", "0,0,128,", "200,0,0,", "0,0,128,", "255,255,255,", "200,0,0,"}
+        For k = 0 To 19
+            lines.Add(abbr & " Skater" & k & "," & (k Mod 10) \ 5 * 2 + 1 + k \ 10 & "," & (12 - k Mod 10) & ",0,10,")
+        Next
+        lines.Add(abbr & " GoalieA,-2,")
+        lines.Add(abbr & " GoalieB,0,")
+        lines.Add(abbr & " GoalieC,1,")
+        lines.Add(team & ",5,")
+        lines.AddRange({"0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,", "12000,9000,", "0,"})
+        Dim full = Path.Combine(Folder, fileName)
+        File.WriteAllLines(full, lines)
+        Return full
+    End Function
+End Module
