@@ -661,9 +661,9 @@ Partial Public Class GameScreen
             Me.clock.BackColor = System.Drawing.Color.Transparent
             Me.clock.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
             Me.clock.ForeColor = System.Drawing.Color.LightYellow
-            Me.clock.Location = New System.Drawing.Point(520, 5)
+            Me.clock.Location = New System.Drawing.Point(514, 3)
             Me.clock.Name = "clock"
-            Me.clock.Size = New System.Drawing.Size(78, 26)
+            Me.clock.Size = New System.Drawing.Size(90, 30)
             Me.clock.TabIndex = 3
             Me.clock.Text = "20:00"
             Me.clock.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -10,7 +10,7 @@ Partial Public Class GameScreen
     ''' unconditionally. The four skater status arrays need at least 10 entries and the goalie
     ''' status arrays at least 3.
     ''' </summary>
-    Private Sub GameScreen_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub GameScreen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' These flags are not declared in this method and can still hold values from an earlier
         ' game, so each one is cleared before the new game starts.
@@ -54,12 +54,12 @@ Partial Public Class GameScreen
                     ' TeamSelect.OpenFileDialog2 plus the name stored in hraw(166), so the logo
                     ' must sit in the same folder as that file. An empty FileName makes the
                     ' FileInfo constructor throw before the existence check runs.
-                    fileExists = System.IO.File.Exists(New System.IO.FileInfo(TeamSelect.OpenFileDialog2.FileName).DirectoryName & "\" & hraw(166))
+                    fileExists = System.IO.File.Exists(System.IO.Path.Combine(New System.IO.FileInfo(TeamSelect.OpenFileDialog2.FileName).DirectoryName, hraw(166)))
                     If fileExists = False Then
                         centerIceImage.Visible = False
                     Else
                         'CENTERICEIMAGE
-                        Dim bm As New Bitmap(New System.IO.FileInfo(TeamSelect.OpenFileDialog2.FileName).DirectoryName & "\" & hraw(166))
+                        Dim bm As New Bitmap(System.IO.Path.Combine(New System.IO.FileInfo(TeamSelect.OpenFileDialog2.FileName).DirectoryName, hraw(166)))
                         ' bmx is a blank bitmap of the same size. The faded logo is drawn into it,
                         ' so the loaded bitmap bm is left unchanged.
                         Dim bmx As New Bitmap(bm.Width, bm.Height)

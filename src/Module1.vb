@@ -928,21 +928,21 @@ Module Module1
     Friend hgoalie3rating As Integer
 
     ''' <summary>
-    ''' Like the raw arrays above, these status arrays have no size and are Nothing until assigned.
+    ''' Status per roster row: ten skaters a grid (0 to 9) and three goalies (0 to 2).
     ''' </summary>
-    Friend vostatus() As String
-    Friend vdstatus() As String
-    Friend hostatus() As String
-    Friend hdstatus() As String
-    Friend vgstatus() As String
-    Friend hgstatus() As String
+    Friend vostatus(9) As String
+    Friend vdstatus(9) As String
+    Friend hostatus(9) As String
+    Friend hdstatus(9) As String
+    Friend vgstatus(2) As String
+    Friend hgstatus(2) As String
 
-    Friend voINJstatus() As String
-    Friend vdINJstatus() As String
-    Friend hoINJstatus() As String
-    Friend hdINJstatus() As String
-    Friend vgINJstatus() As String
-    Friend hgINJstatus() As String
+    Friend voINJstatus(9) As String
+    Friend vdINJstatus(9) As String
+    Friend hoINJstatus(9) As String
+    Friend hdINJstatus(9) As String
+    Friend vgINJstatus(2) As String
+    Friend hgINJstatus(2) As String
 
     Friend vfow As Integer
     Friend hfow As Integer

@@ -59,7 +59,7 @@ Partial Public Class TeamSelect
     ''' Clears 10 entries in each skater status array and 3 in each goalie status array, so those
     ''' arrays must be at least that long. Nothing is cleared if the user answers No.
     ''' </summary>
-    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click, Button3.Click
         Dim result1 = MessageBox.Show("Are you sure you want to return to the main menu? All changes will be lost.", "PELNORIX Hockey", MessageBoxButtons.YesNo)
         If result1 = DialogResult.Yes Then
             Dim i As Integer = 0

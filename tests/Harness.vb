@@ -106,20 +106,37 @@ Friend Module Harness
     End Function
 
     ''' <summary>
-    ''' A game screen loaded with two written teams, each starting its first goalie.
+    ''' Team select with both written teams loaded through its Load Visitor and Load Home buttons,
+    ''' both sides under CPU control, 20-minute periods and the home side hosting.
     ''' </summary>
-    Function NewGame() As GameScreen
-        vraw = String.Concat(File.ReadAllLines(TeamFile("visitors.pelnorix", "Visitors", "VIS"))).Split(","c)
-        hraw = String.Concat(File.ReadAllLines(TeamFile("home.pelnorix", "Homers", "HOM"))).Split(","c)
-        vostatus = New String(9) {} : vdstatus = New String(9) {} : hostatus = New String(9) {} : hdstatus = New String(9) {}
-        vgstatus = New String(2) {} : hgstatus = New String(2) {}
+    Function TeamsPicked() As TeamSelect
         Dim pick = Global.BrasaDex.My.MyProject.Forms.TeamSelect
-        pick.vg1startbox.Checked = True
-        pick.hg1startbox.Checked = True
-        Dim game = Global.BrasaDex.My.MyProject.Forms.GameScreen
-        Invoke(game, "GameScreen_Load", Nothing, EventArgs.Empty)
-        Return game
+        pick.Show()
+        Answer(TeamFile("visitors.pelnorix", "Visitors", "VIS"))
+        Click(pick.Button1)
+        Answer(TeamFile("home.pelnorix", "Homers", "HOM"))
+        Click(pick.Button2)
+        pick.vcontrol.SelectedIndex = 1
+        pick.hcontrol.SelectedIndex = 1
+        pick.ComboBox3.SelectedIndex = 0
+        pick.ComboBox5.SelectedIndex = 0
+        pick.Button9.Text = "HOME HOSTS"
+        Return pick
     End Function
+
+    ''' <summary>The game screen that ADVANCE then NEXT open on the picked teams.</summary>
+    Function NewGame() As GameScreen
+        Dim pick = TeamsPicked()
+        Click(pick.showtime)
+        Click(pick.Button8)
+        Return Global.BrasaDex.My.MyProject.Forms.GameScreen
+    End Function
+
+    ''' <summary>Double-clicks a grid cell, making its row the current one as a click does.</summary>
+    Sub DoubleClick(grid As DataGridView, column As Integer, row As Integer)
+        grid.CurrentCell = grid(column, row)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
+    End Sub
 
     ''' <summary>
     ''' Writes a valid 158-field team file: ten forwards and ten defence on four lines of five,
@@ -129,7 +146,7 @@ Friend Module Harness
         Dim lines As New List(Of String) From {team & "," & abbr & ",TL," & team & " Arena,82,",
             "255,255,255,", "0,0,128,", "200,0,0,", "0,0,128,", "255,255,255,", "200,0,0,"}
         For k = 0 To 19
-            lines.Add(abbr & " Skater" & k & "," & (k Mod 10) \ 5 * 2 + 1 + k \ 10 & "," & (12 - k Mod 10) & ",0,10,")
+            lines.Add(abbr & " Skater" & k & "," & ((k Mod 10) \ 5) * 2 + 1 + k \ 10 & "," & (12 - k Mod 10) & ",0,10,")
         Next
         lines.Add(abbr & " GoalieA,-2,")
         lines.Add(abbr & " GoalieB,0,")
