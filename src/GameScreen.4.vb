@@ -2827,7 +2827,9 @@ Partial Public Class GameScreen
         End If
 
         ROLLBUTTON.Focus()
-
+        ' Mono takes the tool window's title bar out of the designer's client area when the form
+        ' is shown, which hides the bottom row of buttons; the designer's size is set again.
+        ClientSize = New Size(775, 486)
     End Sub
 
 End Class

@@ -224,6 +224,8 @@ Partial Public Class GameScreen
         ElseIf caughtstickthree = True Then
             caughtstickthree = False
             caughtstickresolution()
+        ElseIf scuffleTime = True Or scuffleTimeWhistle = True Then
+            Scufflesettle()
         ElseIf DELAYEDPENALTY = True And delpengo = True Then
             Delayedpenaltyaction()
         ElseIf periodend = True Then
@@ -244,13 +246,13 @@ Partial Public Class GameScreen
             hclear = False
             TimedDumpthePuck()
         ElseIf faceoff = True Then
-            ' Faceoff: the next engine issue.
+            Faceoffroll()
         ElseIf shotaction = True Then
-            ' Shot result: the next engine issue.
+            Shotresult()
         ElseIf shotchance = True Then
-            ' Shot attempt: the next engine issue.
+            Shotattempt()
         Else
-            ' Action chart: the next engine issue.
+            Actionchart()
         End If
 
         gamesummary.AppendText(Environment.NewLine & "(" & period & ") " & antitime & " " & pxp.Text)

@@ -1,0 +1,127 @@
+Public Class EngineTests
+    <Fact>
+    Sub AFaceoffGivesThePuckToTheSideTheDiceFavour()
+        UI(Sub()
+               Dim game = NewGame()
+               faceofflocation = 5 : reddice = 2 : whitedice = 4 : yellowdice = 4
+               game.Faceoffroll()
+               Assert.True(vpossession)
+               Assert.Equal(1, vfow)
+               Assert.StartsWith("VIS ", puckcarrier)
+               Assert.Equal(2D, zone)
+               Assert.True(game.center.Visible)
+               Assert.True(actiondice)
+               faceofflocation = 8 : reddice = 7
+               game.Faceoffroll()
+               Assert.False(vpossession)
+               Assert.StartsWith("HOM ", puckcarrier)
+               Assert.Equal(4D, zone)
+               Assert.True(game.hhicircle.Visible And Not game.center.Visible)
+               Assert.Equal("50", CStr(game.TeamStatBox(2, 10).Value))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub TheChartReachesEachPlayFromTheZonesThatAllowIt()
+        UI(Sub()
+               Dim game = NewGame()
+               Dim plays = Function(possession As Boolean, inZone As Decimal)
+                               Dim found As New HashSet(Of String)
+                               vpossession = possession : zone = inZone
+                               For roll = 0 To 99
+                                   reddice = roll \ 10 : whitedice = roll Mod 10
+                                   found.Add(game.Actionchartplay())
+                               Next
+                               Return found
+                           End Function
+               Dim everyPlay = {"Carryone", "Carrytwo", "Breakawaycarry", "Passoneclean", "Passtwoclean", "Passtwo", "Breakawaypass",
+                                "Turnover", "Boardbattle", "PoP", "Penaltyroll", "DumpthePuck"}
+               Assert.Equal(everyPlay.OrderBy(Function(p) p), plays(True, 1).OrderBy(Function(p) p))
+               Assert.Equal(plays(True, 1), plays(False, 4))
+               Assert.False(plays(True, 4).Overlaps({"DumpthePuck", "Breakawaypass", "Breakawaycarry"}))
+               Assert.Equal(plays(True, 4), plays(False, 1))
+               Assert.False(plays(True, 2).Overlaps({"Passtwo", "Passtwoclean"}))
+               VPOWERPLAY = True
+               Assert.False(plays(True, 1).Overlaps({"Passoneclean", "Passtwo", "Passtwoclean"}))
+               VPOWERPLAY = False
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub AGoalCountsForTheScorerHisAssistantsAndAgainstTheGoalie()
+        UI(Sub()
+               Dim game = NewGame()
+               vpossession = True : puckcarrier = "VIS Skater2" : assist1 = "VIS Skater11" : assist2 = "VIS Skater2"
+               shotrating = 200 : reddice = 9 : whitedice = 9
+               game.Shotresult()
+               Assert.Equal(1, vscore)
+               Assert.Equal("1", game.vscoreboard.Text)
+               Assert.Equal({"1", "1", "0", "1", "1"}, Enumerable.Range(0, 5).Select(Function(c) CStr(game.voscoresheet(c, 2).Value)))
+               Assert.Equal({"0", "0", "1", "1", "1"}, Enumerable.Range(0, 5).Select(Function(c) CStr(game.vdscoresheet(c, 1).Value)))
+               Assert.Equal({"1", "1", "0", "0"}, Enumerable.Range(0, 4).Select(Function(c) CStr(game.hgscoresheet(c, 0).Value)))
+               Assert.Equal("3", vgoal(1))
+               Assert.Equal(1, v3gwg)
+               Assert.Contains("VIS Skater2 (VIS Skater11)", game.Scoresummary.Text)
+               Assert.Equal("1", CStr(game.TeamStatBox(2, 2).Value))
+               Assert.True(faceoff)
+               Assert.Equal(5, faceofflocation)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub ASaveCountsAShotAndNoGoalAndAMissCountsNeither()
+        UI(Sub()
+               Dim game = NewGame()
+               vpossession = False : puckcarrier = "HOM Skater4" : shotrating = 5
+               reddice = 9 : whitedice = 9 : yellowdice = 1
+               game.Shotresult()
+               Assert.Equal(0, hscore)
+               Assert.Equal(1, hshots)
+               Assert.Equal("1", game.hshotscoreboard.Text)
+               Assert.Equal("1", CStr(game.hoscoresheet(0, 4).Value))
+               Assert.Equal({"0", "1", "1", "100"}, Enumerable.Range(0, 4).Select(Function(c) CStr(game.vgscoresheet(c, 0).Value)))
+               vpossession = False : puckcarrier = "HOM Skater4" : reddice = 9 : whitedice = 9 : yellowdice = 9
+               game.Shotresult()
+               Assert.Equal(1, hshots)
+               Assert.Equal("1", CStr(game.hoscoresheet(0, 4).Value))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub APowerPlayGoalFreesThePenalisedPlayer()
+        UI(Sub()
+               Dim game = NewGame()
+               hpen1check = "HOM Skater13" : hpen1type = "min" : hpen1time = "1:30" : hpenorder = 1 : hpen1order = 1
+               hpen2check = "HOM Skater14" : hpen2type = "maj" : hpen2time = "4:00" : hpen2order = 2
+               vboxtotal = 0 : hboxtotal = 0
+               game.AwardingPP()
+               Assert.True(VPOWERPLAY2)
+               vpossession = True : puckcarrier = "VIS Skater0" : shotrating = 200 : reddice = 0 : whitedice = 0
+               game.Shotresult()
+               Assert.Equal("---", hpen1check)
+               Assert.Equal("0:00  ---", game.hbox1.Text)
+               Assert.Equal("HOM Skater14", hpen2check)
+               Assert.True(VPOWERPLAY)
+               Assert.Equal(1, vppg)
+               Assert.Equal(1, v1ppg)
+               Assert.Equal("0", CStr(game.voscoresheet(4, 0).Value))
+               Assert.Contains("(PPG)", game.Scoresummary.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub AScuffleEndsWithAFaceoffOnAWhistleAndPlaysOnWithout()
+        UI(Sub()
+               Dim game = NewGame()
+               time = "10:00" : scuffleTimeWhistle = True : infractor = "dual"
+               game.Scufflesettle()
+               Assert.True(faceoff)
+               Assert.Equal("", infractor)
+               Assert.Equal("09:30", time)
+               faceoff = False : actiondice = False : scuffleTime = True
+               game.Scufflesettle()
+               Assert.True(actiondice)
+               Assert.False(faceoff Or scuffleTime Or scuffleTimeWhistle)
+           End Sub)
+    End Sub
+End Class
