@@ -184,7 +184,9 @@ Partial Public Class GameScreen
         VCPUstrategy()
         HCPUstrategy()
 
-        If postboom = True Then
+        If gotoshootout = True Then
+            Shootoutaction()
+        ElseIf postboom = True Then
             postboom = False
             Posthurt()
         ElseIf goalieCollide = True Then
@@ -229,9 +231,9 @@ Partial Public Class GameScreen
         ElseIf DELAYEDPENALTY = True And delpengo = True Then
             Delayedpenaltyaction()
         ElseIf periodend = True Then
-            ' End of period: the next engine issue.
+            Periodendaction()
         ElseIf advanceperiod = True Then
-            ' Next period: the next engine issue.
+            Advanceperiodaction()
         ElseIf oddManChance = True Then
             oddManChance = False
             If infractor = "2v0" Then

@@ -487,7 +487,7 @@ Partial Public Class GameScreen
     ''' assists (with points and, at even strength or short-handed, +/-) on the scoresheets, the
     ''' period's goals, power-play and short-handed goals (a power-play goal ends the short side's
     ''' earliest minor), the game-winning goal, the scoring summary and the horn. A centre-ice
-    ''' faceoff follows.
+    ''' faceoff follows; in overtime the goal ends the game.
     ''' </summary>
     Sub Goalscored()
         Dim visitors As Boolean = vpossession
@@ -552,9 +552,13 @@ Partial Public Class GameScreen
         shotchance = False
         changevgoalie.Visible = True
         Changehgoalie.Visible = True
-        faceofflocation = 5
-        zone = 2.5
-        faceoff = True
+        If period > 3 Then
+            Gameendaction()
+        Else
+            faceofflocation = 5
+            zone = 2.5
+            faceoff = True
+        End If
     End Sub
 
     ''' <summary>

@@ -35,6 +35,12 @@ Friend Module Harness
                          Catch ex As Exception
                              failure = ex
                          Finally
+                             ' A game left on screen is abandoned through its BACK button, which
+                             ' is how the program resets the game state before the next one.
+                             For Each game In Application.OpenForms.OfType(Of GameScreen)().ToList()
+                                 Answer("Yes")
+                                 Click(game.Button2)
+                             Next
                              replies.Clear()
                              For Each f In Application.OpenForms.Cast(Of Form).ToList()
                                  f.Dispose()
