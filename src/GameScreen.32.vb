@@ -329,10 +329,10 @@ Partial Public Class GameScreen
     ''' The button text acts as the state. "PULL GOALIE" means the goalie is in, and anything else
     ''' means he is pulled.
     ''' </summary>
-    Private Sub Vpull_Click(sender As Object, e As EventArgs)
+    Private Sub Vpull_Click(sender As Object, e As EventArgs) Handles vpull.Click
         If vpull.Text = "PULL GOALIE" Then
             pxp.Text = "The " & vraw(0) & " are pulling the goalie for the extra attacker!"
-            vpull.Text = "RETURN G"
+            vpull.Text = "REPLACE G"
             ' The button is hidden after either action.
             vpull.Visible = False
             ' The goalie in net is remembered so the same one can return. If none of the three is
@@ -372,10 +372,10 @@ Partial Public Class GameScreen
     ''' <summary>
     ''' Mirrors Vpull_Click for the home side, using the same text-as-state rule.
     ''' </summary>
-    Private Sub Hpull_Click(sender As Object, e As EventArgs)
+    Private Sub Hpull_Click(sender As Object, e As EventArgs) Handles hpull.Click
         If hpull.Text = "PULL GOALIE" Then
             pxp.Text = "The " & hraw(0) & " are pulling the goalie for the extra attacker!"
-            hpull.Text = "RETURN G"
+            hpull.Text = "REPLACE G"
             hpull.Visible = False
             If hgoalie1in = True Then
                 hgoaliewas = 1
@@ -407,7 +407,7 @@ Partial Public Class GameScreen
         End If
         gamesummary.AppendText(Environment.NewLine & "(" & period & ") " & antitime & " " & pxp.Text)
     End Sub
-    Private Sub Button4_Click(sender As Object, e As EventArgs)
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' The autopilot choice is saved before CheckBox1 is cleared below.
         If CheckBox1.Checked = True Then
             wasAutopilot = True

@@ -186,8 +186,8 @@ Partial Public Class GameScreen
                     vpulltime = False : hpulltime = False : vpull.Visible = False : hpull.Visible = False : crunchtime = False : vinjurytwo = False : faceoff = False : faceoffaction = False : actiondice = False : hinjurytwo = False : injuryboth = False : fightingtwo = False : shotchance = False : aftershot = False : crunchtime = False
                 Else
                     ' A goalie-return button is hidden while a retriever is being chosen.
-                    If vpull.Text = "RETURN G" Then : vpull.Visible = False : End If
-                    If hpull.Text = "RETURN G" Then : hpull.Visible = False : End If
+                    If vpull.Text = "REPLACE G" Then : vpull.Visible = False : End If
+                    If hpull.Text = "REPLACE G" Then : hpull.Visible = False : End If
                     PLAYERSELECTOR.Items.Clear()
                     'choose best defensemen to subsitute..
                     Dim i As Integer = 0
@@ -322,8 +322,8 @@ Partial Public Class GameScreen
                     Outboardsound()
                     vpulltime = False : hpulltime = False : vpull.Visible = False : hpull.Visible = False : crunchtime = False : vinjurytwo = False : faceoff = False : faceoffaction = False : actiondice = False : hinjurytwo = False : injuryboth = False : fightingtwo = False : shotchance = False : aftershot = False : crunchtime = False
                 Else
-                    If vpull.Text = "RETURN G" Then : vpull.Visible = False : End If
-                    If hpull.Text = "RETURN G" Then : hpull.Visible = False : End If
+                    If vpull.Text = "REPLACE G" Then : vpull.Visible = False : End If
+                    If hpull.Text = "REPLACE G" Then : hpull.Visible = False : End If
                     PLAYERSELECTOR.Items.Clear()
                     'choose best defensemen to subsitute..
                     Dim i As Integer = 0

@@ -209,11 +209,11 @@ Partial Public Class GameScreen
 
                 Else
                     Checkclock()
-                    If vpull.Text = "RETURN G" Then
+                    If vpull.Text = "REPLACE G" Then
                         vpull.Visible = False
                     End If
 
-                    If hpull.Text = "RETURN G" Then
+                    If hpull.Text = "REPLACE G" Then
                         hpull.Visible = False
                     End If
                     ' Lists defenders who are dressed, not OUT and not in any of the four penalty
@@ -418,11 +418,11 @@ Partial Public Class GameScreen
 
                 Else
                     Checkclock()
-                    If vpull.Text = "RETURN G" Then
+                    If vpull.Text = "REPLACE G" Then
                         vpull.Visible = False
                     End If
 
-                    If hpull.Text = "RETURN G" Then
+                    If hpull.Text = "REPLACE G" Then
                         hpull.Visible = False
                     End If
                     PLAYERSELECTOR.Items.Clear()

@@ -550,8 +550,7 @@ Partial Public Class GameScreen
         postfifthshot = False
         actiondice = False
         shotchance = False
-        changevgoalie.Visible = True
-        Changehgoalie.Visible = True
+        Stoppagegoaliebuttons()
         If period > 3 Then
             Gameendaction()
         Else
@@ -611,6 +610,23 @@ Partial Public Class GameScreen
     End Sub
 
     ''' <summary>
+    ''' At a stoppage each side is offered its goalie: a pulled one back (the pull button reads
+    ''' "REPLACE G"), otherwise a change in net.
+    ''' </summary>
+    Private Sub Stoppagegoaliebuttons()
+        If vpull.Text = "REPLACE G" Then
+            vpull.Visible = True
+        Else
+            changevgoalie.Visible = True
+        End If
+        If hpull.Text = "REPLACE G" Then
+            hpull.Visible = True
+        Else
+            Changehgoalie.Visible = True
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Settles the scuffle by the benches that rarePlaysChart starts: with a whistle the officials
     ''' stop play for a centre-ice faceoff (a dual scuffle brings a warning to both benches),
     ''' without one play goes on. The clock runs either way.
@@ -624,8 +640,7 @@ Partial Public Class GameScreen
                 pxp.Text = "The whistle goes as the officials step in to break it up..."
             End If
             Manywhistlessound()
-            changevgoalie.Visible = True
-            Changehgoalie.Visible = True
+            Stoppagegoaliebuttons()
             faceofflocation = 5
             zone = 2.5
             faceoff = True

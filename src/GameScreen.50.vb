@@ -108,6 +108,7 @@ Partial Public Class GameScreen
             pxp.Text = "The puck is about to drop for period " & period & "..."
         End If
         Hidemarkers()
+        Stoppagegoaliebuttons()
         faceofflocation = 5
         zone = 2.5
         faceoff = True
