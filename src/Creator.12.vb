@@ -508,12 +508,12 @@ Partial Public Class Creator
                                 ' The logo file name is resolved against the folder holding the
                                 ' team file. A missing image is handled the same as "x", so the
                                 ' team still loads without a logo.
-                                If Not System.IO.File.Exists(New IO.FileInfo(OpenFileDialog1.FileName).DirectoryName & "\" & loadraw(166)) Then
+                                If Not System.IO.File.Exists(IO.Path.Combine(New IO.FileInfo(OpenFileDialog1.FileName).DirectoryName, loadraw(166))) Then
                                     centerIceImage.Image = Nothing
                                     centerIceImage.Visible = False
                                     centericelogoforsaving = "x"
                                 Else
-                                    Dim image As Bitmap = New Bitmap(New IO.FileInfo(OpenFileDialog1.FileName).DirectoryName & "\" & loadraw(166))
+                                    Dim image As Bitmap = New Bitmap(IO.Path.Combine(New IO.FileInfo(OpenFileDialog1.FileName).DirectoryName, loadraw(166)))
                                     Dim grayScale As Bitmap = New Bitmap(image.Width, image.Height)
                                     Dim rect As Rectangle = New Rectangle(0, 0, grayScale.Width, grayScale.Height)
 

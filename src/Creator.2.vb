@@ -6,7 +6,7 @@ Partial Public Class Creator
     ''' both. Every SelectedIndex set here needs the designer list to hold at least index+1 items,
     ''' or an ArgumentOutOfRangeException is thrown.
     ''' </summary>
-    Private Sub Creator_Load(sender As Object, e As EventArgs)
+    Private Sub Creator_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If (isDraftClass = True) Then
             Text = "PELNORIX Hockey - Draft Class / Player Pool Creator"
             ' The draft-class panel is moved to the top-left corner so it covers the team-editor
@@ -20,8 +20,8 @@ Partial Public Class Creator
             goaliecount.SelectedIndex = 18
             DraftClassLeagueLevel.SelectedIndex = 0
             DraftClassSeasonLength.SelectedIndex = 0
-            lowAge.SelectedIndex = 57
             hiAge.SelectedIndex = 54
+            lowAge.SelectedIndex = 57
             Agecheck.Checked = True
 
         Else
@@ -617,7 +617,7 @@ Partial Public Class Creator
     ''' <summary>
     ''' Home sweater channels use the same digit-only rule as the road boxes.
     ''' </summary>
-    Private Sub HsweatR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatR.KeyPress
+    Private Sub HsweatR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatR.KeyPress, TsweatR.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -627,7 +627,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HsweatG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatG.KeyPress
+    Private Sub HsweatG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatG.KeyPress, TsweatG.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -637,7 +637,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HsweatB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatB.KeyPress
+    Private Sub HsweatB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HsweatB.KeyPress, TsweatB.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -650,7 +650,7 @@ Partial Public Class Creator
     ''' <summary>
     ''' Home number-colour channels also accept only digits and backspace.
     ''' </summary>
-    Private Sub HcolorR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorR.KeyPress
+    Private Sub HcolorR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorR.KeyPress, TcolorR.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -660,7 +660,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HcolorG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorG.KeyPress
+    Private Sub HcolorG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorG.KeyPress, TcolorG.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -670,7 +670,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HcolorB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorB.KeyPress
+    Private Sub HcolorB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HcolorB.KeyPress, TcolorB.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -683,7 +683,7 @@ Partial Public Class Creator
     ''' <summary>
     ''' Home accent channels also accept only digits and backspace.
     ''' </summary>
-    Private Sub HaccentR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentR.KeyPress
+    Private Sub HaccentR_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentR.KeyPress, TaccentR.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -693,7 +693,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HaccentG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentG.KeyPress
+    Private Sub HaccentG_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentG.KeyPress, TaccentG.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then
@@ -703,7 +703,7 @@ Partial Public Class Creator
         End If
     End Sub
 
-    Private Sub HaccentB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentB.KeyPress
+    Private Sub HaccentB_KeyPress(sender As Object, e As KeyPressEventArgs) Handles HaccentB.KeyPress, TaccentB.KeyPress
         If Asc(e.KeyChar) = 8 Then
         Else
             If (Not (Asc(e.KeyChar) >= Asc("0") And Asc(e.KeyChar) <= Asc("9"))) Then

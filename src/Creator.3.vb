@@ -6,7 +6,10 @@ Partial Public Class Creator
     ''' KeyPress. Text assigned from code, or pasted through the context menu, never reaches this
     ''' check.
     ''' </summary>
-    Private Sub s20pim_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles s20pim.KeyPress
+    Private Sub s20pim_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles s20pim.KeyPress,
+        s1pim.KeyPress, s2pim.KeyPress, s3pim.KeyPress, s4pim.KeyPress, s5pim.KeyPress, s6pim.KeyPress, s7pim.KeyPress, s8pim.KeyPress, s9pim.KeyPress, s10pim.KeyPress, s11pim.KeyPress, s12pim.KeyPress, s13pim.KeyPress, s14pim.KeyPress, s15pim.KeyPress, s16pim.KeyPress, s17pim.KeyPress, s18pim.KeyPress, s19pim.KeyPress,
+        s1points.KeyPress, s2points.KeyPress, s3points.KeyPress, s4points.KeyPress, s5points.KeyPress, s6points.KeyPress, s7points.KeyPress, s8points.KeyPress, s9points.KeyPress, s10points.KeyPress, s11points.KeyPress, s12points.KeyPress, s13points.KeyPress, s14points.KeyPress, s15points.KeyPress, s16points.KeyPress, s17points.KeyPress, s18points.KeyPress, s19points.KeyPress, s20points.KeyPress,
+        s1shot.KeyPress, s2shot.KeyPress, s3shot.KeyPress, s4shot.KeyPress, s5shot.KeyPress, s6shot.KeyPress, s7shot.KeyPress, s8shot.KeyPress, s9shot.KeyPress, s10shot.KeyPress, s11shot.KeyPress, s12shot.KeyPress, s13shot.KeyPress, s14shot.KeyPress, s15shot.KeyPress, s16shot.KeyPress, s17shot.KeyPress, s18shot.KeyPress, s19shot.KeyPress, s20shot.KeyPress, ArenaAttendance.KeyPress, ArenaCapacity.KeyPress
         ' 8 is backspace. It exits before the range test, which would otherwise reject it because
         ' 8 is below 48.
         If Asc(e.KeyChar) = 8 Then Exit Sub

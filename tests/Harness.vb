@@ -158,7 +158,7 @@ Friend Module Harness
         lines.Add(abbr & " GoalieB,0,")
         lines.Add(abbr & " GoalieC,1,")
         lines.Add(team & ",5,")
-        lines.AddRange({"0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,", "12000,9000,", "0,"})
+        lines.AddRange({"0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "30,30,22,", "12000,9000,", "0,"})
         Dim full = Path.Combine(Folder, fileName)
         File.WriteAllLines(full, lines)
         Return full

@@ -96,7 +96,7 @@ Public Class PeriodTests
                Assert.Equal(3, vscore + hscore)
                Assert.Equal(vscore > hscore, vshootoutscore > hshootoutscore)
                Assert.Equal(vshootoutscore, v1shootoutG + v2shootoutG + v3shootoutG + v4shootoutG + v5shootoutG + v6shootoutG + v7shootoutG + v8shootoutG + v9shootoutG + v10shootoutG)
-               Assert.Equal(shootoutturn \ 2 - hshootoutscore, vg1shootoutSV)
+               Assert.Equal(shootoutturn \ 2 - hshootoutscore, vg1shootoutSV + vg2shootoutSV + vg3shootoutSV)
            End Sub)
     End Sub
 

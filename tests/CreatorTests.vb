@@ -1,0 +1,130 @@
+Public Class CreatorTests
+    Private Shared Function Editor(draftClass As Boolean) As Creator
+        isDraftClass = draftClass
+        Dim form = Global.BrasaDex.My.MyProject.Forms.Creator
+        form.Show()
+        Return form
+    End Function
+
+    Private Shared Function Fields(file As String) As String()
+        Return String.Concat(IO.File.ReadAllLines(file)).Split(","c)
+    End Function
+
+    <Fact>
+    Sub ATeamMadeByHandSavesAFileTeamSelectLoads()
+        Dim saved = Path.Combine(Folder, "handmade.pelnorix")
+        File.Delete(saved)
+        UI(Sub()
+               Dim form = Editor(False)
+               form.Teamname.Text = "Handmade Hawks" : form.Teamabb.Text = "HMH" : form.Leagueabb.Text = "TL"
+               form.arenaname.Text = "Hand Arena" : form.pxpname.Text = "Handmade"
+               form.ArenaCapacity.Text = "8000" : form.ArenaAttendance.Text = "6000"
+               For i = 1 To 20
+                   form.Controls.Find("s" & i & "name", True)(0).Text = "Skater Number" & i
+                   form.Controls.Find("s" & i & "shot", True)(0).Text = CStr(i Mod 19)
+               Next
+               form.g1name.Text = "Goalie One" : form.g1save.Text = "91" : form.g1gp.Text = "40"
+               Answer(saved)
+               Click(form.savebutton)
+           End Sub)
+        Dim team = Fields(saved)
+        Assert.Equal("Handmade Hawks", team(0))
+        Dim first = Array.IndexOf(team, "Skater Number1")
+        Assert.InRange(first, 23, 118)
+        Assert.Equal({"1", "1"}, team.Skip(first + 1).Take(2))
+        Assert.Equal("Goalie One", team(123))
+        UI(Sub()
+               Dim pick = Global.BrasaDex.My.MyProject.Forms.TeamSelect
+               pick.Show()
+               Answer(saved)
+               Click(pick.Button1)
+               Assert.Equal("Handmade Hawks", pick.visitorname.Text)
+               Assert.Equal("Skater Number18", pick.visitoroffense(0, 0).Value)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub RandomPlayersTakeTheirNamesFromTheNameLists()
+        Dim firsts = Global.BrasaDex.My.Resources.Resources.malefirstnames.Split({Environment.NewLine}, StringSplitOptions.None)
+        Dim lasts = Global.BrasaDex.My.Resources.Resources.Lastnames.Split({Environment.NewLine}, StringSplitOptions.None)
+        UI(Sub()
+               Dim form = Editor(False)
+               form.randomcheck.Checked = True
+               Assert.True(form.Randomaction.Visible)
+               form.randomtop.Checked = True
+               form.randomtype.SelectedIndex = 5
+               Click(form.Randomaction)
+               For i = 1 To 10
+                   Dim name = form.Controls.Find("s" & i & "name", True)(0).Text.Split(" "c)
+                   Assert.Contains(name(0), firsts)
+                   Assert.Contains(name(1), lasts)
+               Next
+               Assert.Equal("", form.s11name.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub ATeamLoadedAndSavedAgainKeepsItsPlayers()
+        Dim original = TeamFile("roundtrip.pelnorix", "Round Trippers", "RTT")
+        Dim saved = Path.Combine(Folder, "roundtrip-again.pelnorix")
+        File.Delete(saved)
+        UI(Sub()
+               Dim form = Editor(False)
+               Answer(original)
+               Click(form.loadbutton)
+               Assert.Equal("Round Trippers", form.Teamname.Text)
+               form.ArenaCapacity.Text = "12000" : form.ArenaAttendance.Text = "9000"
+               Answer(saved)
+               Click(form.savebutton)
+           End Sub)
+        Dim before = Fields(original)
+        Dim after = Fields(saved)
+        Dim players = Function(team As String()) Enumerable.Range(0, 20).Select(Function(k) String.Join("|", team.Skip(23 + 5 * k).Take(5))).OrderBy(Function(p) p)
+        Assert.Equal(players(before), players(after))
+        Assert.Equal(before.Skip(123).Take(6), after.Skip(123).Take(6))
+    End Sub
+
+    <Fact>
+    Sub ADraftClassIsSavedAsAFreeAgentFileTheAgerLoads()
+        Dim saved = Path.Combine(Folder, "draft.xegf")
+        File.Delete(saved)
+        UI(Sub()
+               Dim form = Editor(True)
+               Assert.True(form.DraftClassPanel.Visible)
+               form.DraftClassName.Text = "Class Of Tests"
+               form.skatercount.SelectedItem = "12"
+               form.goaliecount.SelectedItem = "3"
+               Click(form.Button2)
+               Assert.Equal(12, form.skaterClassTable.RowCount)
+               Answer(saved, "OK")
+               Click(form.Button3)
+           End Sub)
+        Dim lines = File.ReadAllLines(saved)
+        Assert.Equal("Class Of Tests,F~A~F,0,x,82,", lines(0))
+        Assert.Equal(1 + 1 + 12 + 1 + 3 + 1, lines.Length)
+        Assert.All(lines.Skip(2).Take(12), Sub(l) Assert.InRange(CInt(l.Split(","c)(6)), 18, 21))
+        UI(Sub()
+               Dim menu = Global.BrasaDex.My.MyProject.Forms.Intro
+               menu.Show()
+               Answer(saved)
+               Click(menu.LoadFaf)
+               Assert.Contains("Class Of Tests", menu.FAFisLoaded.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub AStatBoxRefusesALetter()
+        UI(Sub()
+               Dim form = Editor(False)
+               For Each statBox In {form.s5points, form.s7shot, form.s3pim, form.ArenaCapacity, form.TsweatR}
+                   Dim letter As New KeyPressEventArgs("x"c)
+                   Dim digit As New KeyPressEventArgs("7"c)
+                   Dim raise = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   raise.Invoke(statBox, {letter})
+                   raise.Invoke(statBox, {digit})
+                   Assert.True(letter.Handled)
+                   Assert.False(digit.Handled)
+               Next
+           End Sub)
+    End Sub
+End Class
