@@ -11,7 +11,7 @@ Public Class Intro
         Panel1.Visible = False
     End Sub
 
-    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles EXITBUTTON.Click
+    Friend Sub Button5_Click(sender As Object, e As EventArgs) Handles EXITBUTTON.Click
         If MessageBox.Show("Are you sure you want to exit PELNORIX Hockey?", "PELNORIX Hockey", MessageBoxButtons.YesNo) = DialogResult.Yes Then Close()
     End Sub
 

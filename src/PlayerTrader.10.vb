@@ -69,6 +69,9 @@ Partial Public Class PlayerTrader
             ' final comma.
             Dim input As String = vFAFname.Text & ",F~A~F," & vFAFlevel.SelectedIndex & ",x," & vFAFlength.SelectedItem & ",--SKATERS--,--GOALIES--,--END--,"
             vraw = input.Split(",")
+            visitoroffense.Rows.Clear()
+            visitordefense.Rows.Clear()
+            Button8.Enabled = True
 
             visitorname.Text = vraw(0)
             visitorname.BackColor = Color.Black
@@ -128,6 +131,9 @@ Partial Public Class PlayerTrader
             End Try
             Dim input As String = hFAFname.Text & ",F~A~F," & hFAFlevel.SelectedIndex & ",x," & hFAFlength.SelectedItem & ",--SKATERS--,--GOALIES--,--END--,"
             hraw = input.Split(",")
+            homeoffense.Rows.Clear()
+            homedefense.Rows.Clear()
+            Button9.Enabled = True
 
             homename.Text = hraw(0)
             homename.BackColor = Color.Black

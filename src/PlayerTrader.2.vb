@@ -124,7 +124,7 @@ Partial Public Class PlayerTrader
                     homedefense.Width = 278
                     homedefense.Left = 282
                 End If
-                Label2.Visible = True
+                Label4.Visible = True
                 Panel3.Visible = True
                 homelocale.Visible = True
                 homelocale.Refresh()

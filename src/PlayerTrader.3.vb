@@ -402,7 +402,7 @@ Partial Public Class PlayerTrader
     ''' Resets both sides' pick kinds and the copied stat strings, so no swap or paste is offered
     ''' before a pick is made.
     ''' </summary>
-    Private Sub PlayerTrader_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PlayerTrader_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         hTRADEgoalie = False : hTRADEplayer = False : vTRADEgoalie = False : vTRADEplayer = False : vtradedplayer = ""
         vtradedPTS = "" : vtradedG = "" : vtradedPM = "" : vtradedPIM = "" : vtradedGP = "" : vtradedADJ = "" : htradedplayer = "" : htradedPTS = "" : htradedG = ""
         htradedPM = "" : htradedPIM = "" : htradedGP = "" : htradedADJ = ""

@@ -4,8 +4,8 @@ Partial Public Class PlayerTrader
 
     ''' <summary>
     ''' Re-sorts the visiting team's offense and defense grids and refills them in place. Both grids
-    ''' must already hold at least ten rows each, because rows 0 to 9 are read by index. Named rows
-    ''' need numbers in the columns being ranked, otherwise CInt or the Decimal conversion throws
+    ''' must already hold at least ten rows each, because rows 0 to 9 are read by index. Blank
+    ''' points rank last and stay blank; other ranked values must be numbers, otherwise CInt throws
     ''' partway through.
     ''' </summary>
     Private Sub sortemoutVIS()
@@ -22,8 +22,8 @@ Partial Public Class PlayerTrader
         ' column.
         If visitorlocale.Text <> "F~A~F" Then
             ' Each c holds column 2 of one row, with c1 to c10 for offense and c11 to c20 for
-            ' defense. A row with an empty name keeps -1. That value goes into the copy as "-1"
-            ' and is blanked again further down.
+            ' defense. A row with an empty name or blank points keeps -1. That value goes into
+            ' the copy as "-1" and is blanked again further down.
             Dim c1 As Decimal = -1
             Dim c2 As Decimal = -1
             Dim c3 As Decimal = -1
@@ -46,26 +46,26 @@ Partial Public Class PlayerTrader
             Dim c20 As Decimal = -1
             ' Only an exact "" counts as empty here. A name of a single space still copies its
             ' column 2, but the ranking loop below treats it as empty.
-            If visitoroffense.Rows(0).Cells(0).Value <> "" Then c1 = visitoroffense.Rows(0).Cells(2).Value
-            If visitoroffense.Rows(1).Cells(0).Value <> "" Then c2 = visitoroffense.Rows(1).Cells(2).Value
-            If visitoroffense.Rows(2).Cells(0).Value <> "" Then c3 = visitoroffense.Rows(2).Cells(2).Value
-            If visitoroffense.Rows(3).Cells(0).Value <> "" Then c4 = visitoroffense.Rows(3).Cells(2).Value
-            If visitoroffense.Rows(4).Cells(0).Value <> "" Then c5 = visitoroffense.Rows(4).Cells(2).Value
-            If visitoroffense.Rows(5).Cells(0).Value <> "" Then c6 = visitoroffense.Rows(5).Cells(2).Value
-            If visitoroffense.Rows(6).Cells(0).Value <> "" Then c7 = visitoroffense.Rows(6).Cells(2).Value
-            If visitoroffense.Rows(7).Cells(0).Value <> "" Then c8 = visitoroffense.Rows(7).Cells(2).Value
-            If visitoroffense.Rows(8).Cells(0).Value <> "" Then c9 = visitoroffense.Rows(8).Cells(2).Value
-            If visitoroffense.Rows(9).Cells(0).Value <> "" Then c10 = visitoroffense.Rows(9).Cells(2).Value
-            If visitordefense.Rows(0).Cells(0).Value <> "" Then c11 = visitordefense.Rows(0).Cells(2).Value
-            If visitordefense.Rows(1).Cells(0).Value <> "" Then c12 = visitordefense.Rows(1).Cells(2).Value
-            If visitordefense.Rows(2).Cells(0).Value <> "" Then c13 = visitordefense.Rows(2).Cells(2).Value
-            If visitordefense.Rows(3).Cells(0).Value <> "" Then c14 = visitordefense.Rows(3).Cells(2).Value
-            If visitordefense.Rows(4).Cells(0).Value <> "" Then c15 = visitordefense.Rows(4).Cells(2).Value
-            If visitordefense.Rows(5).Cells(0).Value <> "" Then c16 = visitordefense.Rows(5).Cells(2).Value
-            If visitordefense.Rows(6).Cells(0).Value <> "" Then c17 = visitordefense.Rows(6).Cells(2).Value
-            If visitordefense.Rows(7).Cells(0).Value <> "" Then c18 = visitordefense.Rows(7).Cells(2).Value
-            If visitordefense.Rows(8).Cells(0).Value <> "" Then c19 = visitordefense.Rows(8).Cells(2).Value
-            If visitordefense.Rows(9).Cells(0).Value <> "" Then c20 = visitordefense.Rows(9).Cells(2).Value
+            If visitoroffense.Rows(0).Cells(0).Value <> "" And visitoroffense.Rows(0).Cells(2).Value & "" <> "" Then c1 = visitoroffense.Rows(0).Cells(2).Value
+            If visitoroffense.Rows(1).Cells(0).Value <> "" And visitoroffense.Rows(1).Cells(2).Value & "" <> "" Then c2 = visitoroffense.Rows(1).Cells(2).Value
+            If visitoroffense.Rows(2).Cells(0).Value <> "" And visitoroffense.Rows(2).Cells(2).Value & "" <> "" Then c3 = visitoroffense.Rows(2).Cells(2).Value
+            If visitoroffense.Rows(3).Cells(0).Value <> "" And visitoroffense.Rows(3).Cells(2).Value & "" <> "" Then c4 = visitoroffense.Rows(3).Cells(2).Value
+            If visitoroffense.Rows(4).Cells(0).Value <> "" And visitoroffense.Rows(4).Cells(2).Value & "" <> "" Then c5 = visitoroffense.Rows(4).Cells(2).Value
+            If visitoroffense.Rows(5).Cells(0).Value <> "" And visitoroffense.Rows(5).Cells(2).Value & "" <> "" Then c6 = visitoroffense.Rows(5).Cells(2).Value
+            If visitoroffense.Rows(6).Cells(0).Value <> "" And visitoroffense.Rows(6).Cells(2).Value & "" <> "" Then c7 = visitoroffense.Rows(6).Cells(2).Value
+            If visitoroffense.Rows(7).Cells(0).Value <> "" And visitoroffense.Rows(7).Cells(2).Value & "" <> "" Then c8 = visitoroffense.Rows(7).Cells(2).Value
+            If visitoroffense.Rows(8).Cells(0).Value <> "" And visitoroffense.Rows(8).Cells(2).Value & "" <> "" Then c9 = visitoroffense.Rows(8).Cells(2).Value
+            If visitoroffense.Rows(9).Cells(0).Value <> "" And visitoroffense.Rows(9).Cells(2).Value & "" <> "" Then c10 = visitoroffense.Rows(9).Cells(2).Value
+            If visitordefense.Rows(0).Cells(0).Value <> "" And visitordefense.Rows(0).Cells(2).Value & "" <> "" Then c11 = visitordefense.Rows(0).Cells(2).Value
+            If visitordefense.Rows(1).Cells(0).Value <> "" And visitordefense.Rows(1).Cells(2).Value & "" <> "" Then c12 = visitordefense.Rows(1).Cells(2).Value
+            If visitordefense.Rows(2).Cells(0).Value <> "" And visitordefense.Rows(2).Cells(2).Value & "" <> "" Then c13 = visitordefense.Rows(2).Cells(2).Value
+            If visitordefense.Rows(3).Cells(0).Value <> "" And visitordefense.Rows(3).Cells(2).Value & "" <> "" Then c14 = visitordefense.Rows(3).Cells(2).Value
+            If visitordefense.Rows(4).Cells(0).Value <> "" And visitordefense.Rows(4).Cells(2).Value & "" <> "" Then c15 = visitordefense.Rows(4).Cells(2).Value
+            If visitordefense.Rows(5).Cells(0).Value <> "" And visitordefense.Rows(5).Cells(2).Value & "" <> "" Then c16 = visitordefense.Rows(5).Cells(2).Value
+            If visitordefense.Rows(6).Cells(0).Value <> "" And visitordefense.Rows(6).Cells(2).Value & "" <> "" Then c17 = visitordefense.Rows(6).Cells(2).Value
+            If visitordefense.Rows(7).Cells(0).Value <> "" And visitordefense.Rows(7).Cells(2).Value & "" <> "" Then c18 = visitordefense.Rows(7).Cells(2).Value
+            If visitordefense.Rows(8).Cells(0).Value <> "" And visitordefense.Rows(8).Cells(2).Value & "" <> "" Then c19 = visitordefense.Rows(8).Cells(2).Value
+            If visitordefense.Rows(9).Cells(0).Value <> "" And visitordefense.Rows(9).Cells(2).Value & "" <> "" Then c20 = visitordefense.Rows(9).Cells(2).Value
             'first
             Dim row1() As String = New String() {visitoroffense.Rows(0).Cells(0).Value, visitoroffense.Rows(0).Cells(1).Value, c1, visitoroffense.Rows(0).Cells(3).Value, visitoroffense.Rows(0).Cells(4).Value, visitoroffense.Rows(0).Cells(5).Value, visitoroffense.Rows(0).Cells(6).Value}
             ' All seven columns go in as strings, so c1 becomes "-1" when the row was empty.
@@ -207,7 +207,7 @@ Partial Public Class PlayerTrader
             Dim f As Integer
             ' Offense is sorted on column 2 only, highest first, and stays in its own grid.
             While f + 1 <= visitoroffense.RowCount
-                If visitoroffense.Rows(f).Cells(0).Value <> "" And visitoroffense.Rows(f).Cells(0).Value <> " " Then
+                If visitoroffense.Rows(f).Cells(0).Value <> "" And visitoroffense.Rows(f).Cells(0).Value <> " " And visitoroffense.Rows(f).Cells(2).Value & "" <> "" Then
                     ' Multiplying by 1 stores an Integer instead of the cell's text. That makes
                     ' the sort below compare numbers, so 10 ranks above 9 instead of below it as a
                     ' string would.

@@ -19,29 +19,29 @@ Partial Public Class PlayerTrader
             Dim textBox1, textBox2, textBox3, textBox4, textBox5, textBox6, textBox7, textBox8, textBox9, textBox10, textBox11, textBox12, textBox13, textBox14, textBox15, textBox16, textBox17, textBox18, textBox19, textBox20 As Decimal
             textBox1 = -1 : textBox2 = -1 : textBox3 = -1 : textBox4 = -1 : textBox5 = -1 : textBox6 = -1 : textBox7 = -1 : textBox8 = -1 : textBox9 = -1 : textBox10 = -1
             textBox11 = -1 : textBox12 = -1 : textBox13 = -1 : textBox14 = -1 : textBox15 = -1 : textBox16 = -1 : textBox17 = -1 : textBox18 = -1 : textBox19 = -1 : textBox20 = -1
-            ' Only a non-empty name takes the grid's column 2 value. An unnamed slot keeps -1,
-            ' which is turned back into a blank after the copy-back.
-            If homeoffense(0, 0).Value <> "" Then textBox1 = homeoffense(2, 0).Value
-            If homeoffense(0, 1).Value <> "" Then textBox2 = homeoffense(2, 1).Value
-            If homeoffense(0, 2).Value <> "" Then textBox3 = homeoffense(2, 2).Value
-            If homeoffense(0, 3).Value <> "" Then textBox4 = homeoffense(2, 3).Value
-            If homeoffense(0, 4).Value <> "" Then textBox5 = homeoffense(2, 4).Value
-            If homeoffense(0, 5).Value <> "" Then textBox6 = homeoffense(2, 5).Value
-            If homeoffense(0, 6).Value <> "" Then textBox7 = homeoffense(2, 6).Value
-            If homeoffense(0, 7).Value <> "" Then textBox8 = homeoffense(2, 7).Value
-            If homeoffense(0, 8).Value <> "" Then textBox9 = homeoffense(2, 8).Value
-            If homeoffense(0, 9).Value <> "" Then textBox10 = homeoffense(2, 9).Value
+            ' Only a non-empty name with points takes the grid's column 2 value. Any other slot
+            ' keeps -1, which is turned back into a blank after the copy-back.
+            If homeoffense(0, 0).Value <> "" And homeoffense(2, 0).Value & "" <> "" Then textBox1 = homeoffense(2, 0).Value
+            If homeoffense(0, 1).Value <> "" And homeoffense(2, 1).Value & "" <> "" Then textBox2 = homeoffense(2, 1).Value
+            If homeoffense(0, 2).Value <> "" And homeoffense(2, 2).Value & "" <> "" Then textBox3 = homeoffense(2, 2).Value
+            If homeoffense(0, 3).Value <> "" And homeoffense(2, 3).Value & "" <> "" Then textBox4 = homeoffense(2, 3).Value
+            If homeoffense(0, 4).Value <> "" And homeoffense(2, 4).Value & "" <> "" Then textBox5 = homeoffense(2, 4).Value
+            If homeoffense(0, 5).Value <> "" And homeoffense(2, 5).Value & "" <> "" Then textBox6 = homeoffense(2, 5).Value
+            If homeoffense(0, 6).Value <> "" And homeoffense(2, 6).Value & "" <> "" Then textBox7 = homeoffense(2, 6).Value
+            If homeoffense(0, 7).Value <> "" And homeoffense(2, 7).Value & "" <> "" Then textBox8 = homeoffense(2, 7).Value
+            If homeoffense(0, 8).Value <> "" And homeoffense(2, 8).Value & "" <> "" Then textBox9 = homeoffense(2, 8).Value
+            If homeoffense(0, 9).Value <> "" And homeoffense(2, 9).Value & "" <> "" Then textBox10 = homeoffense(2, 9).Value
 
-            If homedefense(0, 0).Value <> "" Then textBox11 = homedefense(2, 0).Value
-            If homedefense(0, 1).Value <> "" Then textBox12 = homedefense(2, 1).Value
-            If homedefense(0, 2).Value <> "" Then textBox13 = homedefense(2, 2).Value
-            If homedefense(0, 3).Value <> "" Then textBox14 = homedefense(2, 3).Value
-            If homedefense(0, 4).Value <> "" Then textBox15 = homedefense(2, 4).Value
-            If homedefense(0, 5).Value <> "" Then textBox16 = homedefense(2, 5).Value
-            If homedefense(0, 6).Value <> "" Then textBox17 = homedefense(2, 6).Value
-            If homedefense(0, 7).Value <> "" Then textBox18 = homedefense(2, 7).Value
-            If homedefense(0, 8).Value <> "" Then textBox19 = homedefense(2, 8).Value
-            If homedefense(0, 9).Value <> "" Then textBox20 = homedefense(2, 9).Value
+            If homedefense(0, 0).Value <> "" And homedefense(2, 0).Value & "" <> "" Then textBox11 = homedefense(2, 0).Value
+            If homedefense(0, 1).Value <> "" And homedefense(2, 1).Value & "" <> "" Then textBox12 = homedefense(2, 1).Value
+            If homedefense(0, 2).Value <> "" And homedefense(2, 2).Value & "" <> "" Then textBox13 = homedefense(2, 2).Value
+            If homedefense(0, 3).Value <> "" And homedefense(2, 3).Value & "" <> "" Then textBox14 = homedefense(2, 3).Value
+            If homedefense(0, 4).Value <> "" And homedefense(2, 4).Value & "" <> "" Then textBox15 = homedefense(2, 4).Value
+            If homedefense(0, 5).Value <> "" And homedefense(2, 5).Value & "" <> "" Then textBox16 = homedefense(2, 5).Value
+            If homedefense(0, 6).Value <> "" And homedefense(2, 6).Value & "" <> "" Then textBox17 = homedefense(2, 6).Value
+            If homedefense(0, 7).Value <> "" And homedefense(2, 7).Value & "" <> "" Then textBox18 = homedefense(2, 7).Value
+            If homedefense(0, 8).Value <> "" And homedefense(2, 8).Value & "" <> "" Then textBox19 = homedefense(2, 8).Value
+            If homedefense(0, 9).Value <> "" And homedefense(2, 9).Value & "" <> "" Then textBox20 = homedefense(2, 9).Value
             ' Offense rows become Hiddendatagrid rows 0-9 and defense rows become 10-19. The
             ' Decimal in column 2 becomes its string, so an empty slot reads "-1".
             Dim row0() As String = New String() {homeoffense(0, 0).Value, homeoffense(1, 0).Value, textBox1, homeoffense(3, 0).Value, homeoffense(4, 0).Value, homeoffense(5, 0).Value, homeoffense(6, 0).Value}
@@ -182,7 +182,7 @@ Partial Public Class PlayerTrader
             ' compares numbers rather than text (as text "9" would rank above "10") and never
             ' meets a mix of types.
             While current + 1 <= homeoffense.RowCount
-                If homeoffense(0, current).Value <> "" And homeoffense(0, current).Value <> " " Then
+                If homeoffense(0, current).Value <> "" And homeoffense(0, current).Value <> " " And homeoffense(2, current).Value & "" <> "" Then
                     homeoffense(2, current).Value = CInt(homeoffense(2, current).Value) * 1
                 Else
                     homeoffense(2, current).Value = -1

@@ -318,7 +318,7 @@ Partial Public Class PlayerTrader
                 If homedefense.RowCount < 1 Then
                     ' Goalies go into the defense grid with "G" in column 1, matching the "F~A~F"
                     ' layout.
-                    Dim row As String() = New String() {vtradedplayer, "G", CInt(vtradedGP), CInt(vtradedADJ), "", ""}
+                    Dim row As String() = New String() {vtradedplayer, "G", CInt(vtradedGP), CInt(vtradedADJ), vtradedAGE, "", ""}
                     homedefense.Rows.Add(row)
                 Else
 

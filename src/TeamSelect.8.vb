@@ -32,12 +32,10 @@ Partial Public Class TeamSelect
     End Sub
 
     ''' <summary>
-    ''' EXIT on the options panel asks, then ends the program as the game screen's EXIT does.
+    ''' EXIT on the options panel asks, then ends the program as the main menu's EXIT does.
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        If MessageBox.Show("Are you sure you want to exit PELNORIX Hockey?", "PELNORIX Hockey", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-            Intro.Close()
-        End If
+        Intro.Button5_Click(sender, e)
     End Sub
 
     ''' <summary>

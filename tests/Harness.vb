@@ -72,17 +72,19 @@ Friend Module Harness
     End Sub
 
     Private Sub AnswerOpenDialog(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+        For Each f In Application.OpenForms.Cast(Of Form).Reverse().ToList()
             If Not f.Modal Or replies.Count = 0 Then Continue For
             Dim reply = replies.Dequeue()
             Dim owner = TryCast(Field(f, "owner"), FileDialog)
+            Dim button As Button
             If owner IsNot Nothing Then
                 CType(Field(owner, "fileNameComboBox"), ComboBox).Text = reply
-                CType(Field(owner, "openSaveButton"), Button).PerformClick()
+                button = CType(Field(owner, "openSaveButton"), Button)
             Else
-                Dim buttons = Descendants(f).OfType(Of Button)()
-                buttons.First(Function(b) b.Text.Replace("&", "") = reply).PerformClick()
+                button = Descendants(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = reply)
             End If
+            ' Clicked after this tick, so that a dialog the click opens is answered by a later one.
+            f.BeginInvoke(New Action(AddressOf button.PerformClick))
             Exit For
         Next
     End Sub
@@ -158,7 +160,7 @@ Friend Module Harness
         lines.Add(abbr & " GoalieB,0,")
         lines.Add(abbr & " GoalieC,1,")
         lines.Add(team & ",5,")
-        lines.AddRange({"0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "0,0,0,0,0,", "30,30,22,", "12000,9000,", "0,"})
+        lines.AddRange({"20,21,22,23,24,", "25,26,27,28,29,", "30,31,32,33,34,", "35,36,37,38,39,", "30,30,22,", "12000,9000,", "0,"})
         Dim full = Path.Combine(Folder, fileName)
         File.WriteAllLines(full, lines)
         Return full
