@@ -1328,9 +1328,9 @@ Partial Public Class Developer
             ' The sort key is column 2 * 1000 + column 3. Column 2 orders first, and column 3 only
             ' breaks ties while it stays within 0 to 999: 45 and 12 give 45012, ahead of 44 and
             ' 900, which give 44900. The loop reads rows 0 to 19, so Hiddendatagrid must hold the
-            ' twenty rows added above. Every row needs numbers in columns 2 and 3, including rows
-            ' copied unchanged.
-            Hiddendatagrid.Item(7, i).Value = CInt(Hiddendatagrid.Item(2, i).Value) * 1000 + CInt(Hiddendatagrid.Item(3, i).Value)
+            ' twenty rows added above. A row with a blank name is passed over with -1, so it sorts
+            ' last; every other row needs numbers in columns 2 and 3.
+            Hiddendatagrid.Item(7, i).Value = If(String.IsNullOrWhiteSpace(Hiddendatagrid.Item(0, i).Value & ""), -1, CInt(Hiddendatagrid.Item(2, i).Value) * 1000 + CInt(Hiddendatagrid.Item(3, i).Value))
         Next
         ' Sorts all twenty rows descending by the key in column 7.
         Hiddendatagrid.Sort(Hiddendatagrid.Columns(7), ListSortDirection.Descending)
