@@ -2410,17 +2410,7 @@ Partial Public Class GameScreen
         hscoreboard.Text = hscore
         perscoreboard.Text = period
 
-        ' Period length follows ComboBox3. Index 0 is 20:00, 1 is 15:00 and 2 is 12:00; anything
-        ' else, including no selection (-1), gives 05:00.
-        If TeamSelect.ComboBox3.SelectedIndex = 0 Then
-            time = "20:00"
-        ElseIf TeamSelect.ComboBox3.SelectedIndex = 1 Then
-            time = "15:00"
-        ElseIf TeamSelect.ComboBox3.SelectedIndex = 2 Then
-            time = "12:00"
-        Else
-            time = "05:00"
-        End If
+        time = Periodlength()
 
         voneshots = 0
         honeshots = 0

@@ -61,14 +61,8 @@ Partial Public Class GameScreen
             time = "20:00"
         ElseIf period > 3 And (TeamSelect.ComboBox4.SelectedIndex = 2 Or TeamSelect.ComboBox4.SelectedIndex = 3) Then
             time = "05:00"
-        ElseIf TeamSelect.ComboBox3.SelectedIndex = 0 Then
-            time = "20:00"
-        ElseIf TeamSelect.ComboBox3.SelectedIndex = 1 Then
-            time = "15:00"
-        ElseIf TeamSelect.ComboBox3.SelectedIndex = 2 Then
-            time = "12:00"
         Else
-            time = "05:00"
+            time = Periodlength()
         End If
         clock.Text = time
         antitime = "00:00"
@@ -115,6 +109,21 @@ Partial Public Class GameScreen
         VCPUstrategy()
         vtempopanel.Visible = True
     End Sub
+
+    ''' <summary>
+    ''' The period length chosen on team select (ComboBox3): index 0 is 20:00, 1 is 15:00 and 2
+    ''' is 12:00; anything else, including no selection (-1), gives 05:00.
+    ''' </summary>
+    Private Function Periodlength() As String
+        If TeamSelect.ComboBox3.SelectedIndex = 0 Then
+            Return "20:00"
+        ElseIf TeamSelect.ComboBox3.SelectedIndex = 1 Then
+            Return "15:00"
+        ElseIf TeamSelect.ComboBox3.SelectedIndex = 2 Then
+            Return "12:00"
+        End If
+        Return "05:00"
+    End Function
 
     ''' <summary>
     ''' The shootout, one shot a roll: the visitors shoot first in each round, each side's
