@@ -6,10 +6,6 @@ Public Class CreatorTests
         Return form
     End Function
 
-    Private Shared Function Fields(file As String) As String()
-        Return String.Concat(IO.File.ReadAllLines(file)).Split(","c)
-    End Function
-
     <Fact>
     Sub ATeamMadeByHandSavesAFileTeamSelectLoads()
         Dim saved = Path.Combine(Folder, "handmade.pelnorix")
@@ -117,13 +113,8 @@ Public Class CreatorTests
         UI(Sub()
                Dim form = Editor(False)
                For Each statBox In {form.s5points, form.s7shot, form.s3pim, form.ArenaCapacity, form.TsweatR}
-                   Dim letter As New KeyPressEventArgs("x"c)
-                   Dim digit As New KeyPressEventArgs("7"c)
-                   Dim raise = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                   raise.Invoke(statBox, {letter})
-                   raise.Invoke(statBox, {digit})
-                   Assert.True(letter.Handled)
-                   Assert.False(digit.Handled)
+                   Assert.True(Refused(statBox, "x"c))
+                   Assert.False(Refused(statBox, "7"c))
                Next
            End Sub)
     End Sub

@@ -46,7 +46,7 @@ Public Class DeveloperTests
                Answer(saved)
                Click(form.Button8)
            End Sub)
-        Dim team = String.Concat(File.ReadAllLines(saved)).Split(","c)
+        Dim team = Fields(saved)
         Dim skater = Function(name As String)
                          Dim slot = (Array.IndexOf(team, name) - 23) \ 5
                          Return {team(25 + 5 * slot), team(131 + slot), team(26 + 5 * slot), team(27 + 5 * slot), team(167 + slot)}
@@ -88,16 +88,11 @@ Public Class DeveloperTests
     Sub StatBoxesTakeDigitsAndOnlyPlusMinusTakesAMinusSign()
         UI(Sub()
                Dim form = Global.BrasaDex.My.MyProject.Forms.Developer
-               Dim press = Function(box As Control, key As Char)
-                               Dim e As New KeyPressEventArgs(key)
-                               GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {e})
-                               Return e.Handled
-                           End Function
-               Assert.True(press(form.voGP0, "a"c))
-               Assert.True(press(form.vgSV2, "-"c))
-               Assert.False(press(form.vdSH9, "7"c))
-               Assert.False(press(form.vdPLUS3, "-"c))
-               Assert.True(press(form.voPLUS0, "x"c))
+               Assert.True(Refused(form.voGP0, "a"c))
+               Assert.True(Refused(form.vgSV2, "-"c))
+               Assert.False(Refused(form.vdSH9, "7"c))
+               Assert.False(Refused(form.vdPLUS3, "-"c))
+               Assert.True(Refused(form.voPLUS0, "x"c))
            End Sub)
     End Sub
 

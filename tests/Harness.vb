@@ -140,6 +140,18 @@ Friend Module Harness
         Return Global.BrasaDex.My.MyProject.Forms.GameScreen
     End Function
 
+    ''' <summary>A team file's fields, its lines joined as the program reads them.</summary>
+    Function Fields(file As String) As String()
+        Return String.Concat(IO.File.ReadAllLines(file)).Split(","c)
+    End Function
+
+    ''' <summary>Types one key into a box, as a keystroke would; True when the box refuses it.</summary>
+    Function Refused(box As Control, key As Char) As Boolean
+        Dim press As New KeyPressEventArgs(key)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {press})
+        Return press.Handled
+    End Function
+
     ''' <summary>Double-clicks a grid cell, making its row the current one as a click does.</summary>
     Sub DoubleClick(grid As DataGridView, column As Integer, row As Integer)
         grid.CurrentCell = grid(column, row)
