@@ -23,9 +23,8 @@ Partial Public Class GameScreen
         If v1gp <> 0 Then 'if no games played, do not add a number in the table to avoid divide by 0
             'fw
             Dim v1g1 As Decimal = (v1sh * 0.1) + (v1g * 2) + (v1a * 0.9) + (v1gwg * 2.3) + v1shootoutG
-            ' The rating is stored in the row as text, so capping it below 10 keeps a single digit
-            ' before the decimal point and a text comparison orders the ratings the same way a
-            ' numeric one would. A "10.5" would sort below "9.0".
+            ' The rating is stored in the row as text; capping it below 10 keeps a single digit
+            ' before the decimal point.
             If v1g1 >= 10 Then
                 v1g1 = (999 / 100)
             End If
@@ -561,8 +560,9 @@ Partial Public Class GameScreen
             row = New String() {"H", hraw(1), Homegoalie(0, 2).Value, hg3ga3}
             starmaker.Rows.Add(row)
         End If
-        ' sort descending
-        starmaker.Sort(starmaker.Columns(3), ListSortDirection.Descending)
+        ' sort descending (by the rating's value: Mono's column sort leaves ratings such as "6.3"
+        ' and "7.1" out of order)
+        starmaker.Sort(New Starorder())
 
         ' check if stars are home team or visitor
         star1TM.Text = starmaker.Item(1, 0).Value
@@ -620,4 +620,12 @@ Partial Public Class GameScreen
 
 
     End Sub
+
+    ''' <summary>Orders starmaker rows by the rating in column 3, highest first.</summary>
+    Private Class Starorder
+        Implements IComparer
+        Public Function Compare(x As Object, y As Object) As Integer Implements IComparer.Compare
+            Return CDec(y.Cells(3).Value).CompareTo(CDec(x.Cells(3).Value))
+        End Function
+    End Class
 End Class

@@ -2820,6 +2820,16 @@ Partial Public Class GameScreen
         ' Mono takes the tool window's title bar out of the designer's client area when the form
         ' is shown, which hides the bottom row of buttons; the designer's size is set again.
         ClientSize = New Size(775, 486)
+        ' Mono draws no text in a label or grid row lower than the line of the font standing in for
+        ' Microsoft Sans Serif: the scores and the team stats rows (not the spacers 0, 4 and 8) get
+        ' the height their text needs, about the same centres, the scoring summary giving the room.
+        vscoreboard.Bounds = New Rectangle(411, 31, 50, 36)
+        hscoreboard.Bounds = New Rectangle(656, 31, 50, 36)
+        For Each statrow As DataGridViewRow In TeamStatBox.Rows
+            If statrow.Index Mod 4 <> 0 Then statrow.Height = 15
+        Next
+        TeamStatBox.Height += 36
+        Scoresummary.Top += 36 : Scoresummary.Height -= 36
     End Sub
 
 End Class

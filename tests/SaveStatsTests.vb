@@ -20,6 +20,18 @@ Public Class SaveStatsTests
     End Sub
 
     <Fact>
+    Sub TheStarsFollowTheirRatings()
+        UI(Sub()
+               Dim game = NewGame()
+               v1sh = 3 : v1g = 3
+               v2sh = 2 : v2g = 3 : v2a = 1
+               v3sh = 5 : v3g = 2
+               game.Calculatestars()
+               Assert.Equal({"VIS Skater1", "VIS Skater0", "VIS Skater2"}, {game.star1player.Text, game.star2player.Text, game.star3player.Text})
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub SaveStatsNamesTheStarsAndWritesTheTextAndCsvExports()
         Dim text = Path.Combine(Folder, "game.txt")
         Dim csv = Path.Combine(Folder, "game.csv")
