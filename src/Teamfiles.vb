@@ -5,7 +5,9 @@ Friend Module Teamfiles
     ''' Writes a team as the team creator writes a .pelnorix: every field of the file it came from
     ''' is kept (a file without the optional third kit, logo and ages gets them empty, up to the
     ''' creator's 227 fields), with the players' fields rebuilt from the grids (name, LN, PTS, G%,
-    ''' +/-, PIM, AGE; goalies name, G, GP, ADJ, AGE), on the lines the creator writes.
+    ''' +/-, PIM, AGE; goalies name, G, GP, ADJ, AGE), on the lines the creator writes. An empty
+    ''' slot is written as the creator writes one: a name of one space and 0 for its numbers, a
+    ''' goalie's rating one space.
     ''' </summary>
     Friend Sub Writeteam(sw As StreamWriter, raw() As String, offense As DataGridView, defense As DataGridView, goalies As DataGridView)
         Dim fields As New List(Of String)(raw)
@@ -26,12 +28,19 @@ Friend Module Teamfiles
             fields(27 + 5 * k) = row.Cells(5).Value & ""
             fields(131 + k) = row.Cells(2).Value & ""
             fields(167 + k) = row.Cells(6).Value & ""
+            If fields(23 + 5 * k).Trim = "" Then
+                fields(23 + 5 * k) = " "
+                fields(25 + 5 * k) = "0" : fields(26 + 5 * k) = "0" : fields(27 + 5 * k) = "0" : fields(131 + k) = "0"
+            End If
         Next
         For j As Integer = 0 To 2
             fields(123 + 2 * j) = goalies(0, j).Value & ""
             fields(124 + 2 * j) = goalies(3, j).Value & ""
             fields(151 + j) = goalies(2, j).Value & ""
             fields(187 + j) = goalies(4, j).Value & ""
+            If fields(123 + 2 * j).Trim = "" Then
+                fields(123 + 2 * j) = " " : fields(124 + 2 * j) = " " : fields(151 + j) = "0"
+            End If
         Next
         ' Name to season length, the three kits' colours, twenty skaters, three goalies, the
         ' short name and power play, points, games played, arena, level, third kit, logo, skater

@@ -105,6 +105,40 @@ Public Class TraderTests
     End Sub
 
     <Fact>
+    Sub ATeamSavedWithReleasedPlayersPlaysAPeriod()
+        Dim teamSaved = Path.Combine(Folder, "releasers-saved.pelnorix")
+        File.Delete(teamSaved) : File.Delete(Path.Combine(Folder, "let-go.xegf"))
+        UI(Sub()
+               Dim t = Trader()
+               Answer(TeamFile("releasers.pelnorix", "Releasers", "REL"))
+               Click(t.Button1)
+               Click(t.hCreateFAF)
+               t.hFAFname.Text = "Let go"
+               Answer(Path.Combine(Folder, "let-go.xegf"))
+               Click(t.hFAFcreate)
+               For Each grid In {t.visitoroffense, t.visitorgoalie}
+                   DoubleClick(grid, 0, 0)
+                   Click(t.vcut)
+                   Answer("OK")
+                   Click(t.hpaste)
+               Next
+               Answer(teamSaved)
+               Click(t.Button8)
+           End Sub)
+        UI(Sub()
+               Dim pick = TeamsPicked()
+               Answer(teamSaved)
+               Click(pick.Button1)
+               Click(pick.showtime)
+               Click(pick.Button8)
+               Dim game = Global.BrasaDex.My.MyProject.Forms.GameScreen
+               Do Until period = 2
+                   Invoke(game, "ROLLBUTTON_Click", Nothing, EventArgs.Empty)
+               Loop
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub AGoalieKeepsHisAgeAndBlankPointsStayBlankWhenMoved()
         File.Delete(Path.Combine(Folder, "empty.xegf"))
         UI(Sub()
