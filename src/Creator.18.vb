@@ -48,6 +48,10 @@ Partial Public Class Creator
             keyPM.Visible = False
             keyPIM.Visible = False
             keyage.Visible = True
+            ' Hidden while SelectedItem is set here and below, because the Gadj and Age handlers
+            ' only re-sort the goalie table when ComboBoxGadj is visible. This stops a row load
+            ' from reordering the grid.
+            ComboBoxGadj.Visible = False
             ComboBoxAge.SelectedItem = goalieClassTable.Item(3, row).Value
             ComboBoxAge.Visible = True
             fieldPTSgp.Text = CStr(goalieClassTable.Item(1, row).Value)
@@ -63,10 +67,6 @@ Partial Public Class Creator
                 ComboBoxGadj.Items.Add(gadj)
                 gadj = gadj + 1
             Loop
-            ' Hidden while SelectedItem is set, because the Gadj and Age handlers only re-sort the
-            ' goalie table when ComboBoxGadj is visible. This stops a row load from reordering the
-            ' grid.
-            ComboBoxGadj.Visible = False
             Dim gadjnumber As Integer = CInt(goalieClassTable.Item(2, row).Value)
             ComboBoxGadj.SelectedItem = gadjnumber
             ComboBoxGadj.Visible = True
@@ -281,7 +281,7 @@ Partial Public Class Creator
                 ' Setting these combos fires their handlers, which write the rolled values into
                 ' the current skater's row.
                 ComboBoxGadj.SelectedItem = randomSHnumber
-                ComboBoxPM.SelectedItem = randomPMnumber
+                ComboBoxPM.SelectedItem = randomPMnumber.ToString
             Else
                 randomgoalieratings()
                 Dim z = 2

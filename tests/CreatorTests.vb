@@ -108,6 +108,54 @@ Public Class CreatorTests
            End Sub)
     End Sub
 
+    ''' <summary>The draft class creator with 12 skaters and 3 goalies generated.</summary>
+    Private Shared Function Generated() As Creator
+        Dim form = Editor(True)
+        form.skatercount.SelectedItem = "12"
+        form.goaliecount.SelectedItem = "3"
+        Click(form.Button2)
+        Return form
+    End Function
+
+    <Fact>
+    Sub ClickingOneGoalieAfterAnotherKeepsTheirGamesAndAdjustments()
+        UI(Sub()
+               Dim form = Generated()
+               Dim goalies = form.goalieClassTable
+               Dim rows = {({"Troy Lambert", "43", "-3", "19"}), ({"Luke Barker", "38", "-5", "20"}), ({"Joel Irwin", "27", "-4", "21"})}
+               For r = 0 To 2
+                   For c = 0 To 3
+                       goalies(c, r).Value = rows(r)(c)
+                   Next
+               Next
+               For Each clicked In {0, 1}
+                   goalies.CurrentCell = goalies(0, clicked)
+                   Invoke(form, "goalieClassTable_CellClick", goalies, New DataGridViewCellEventArgs(0, clicked))
+               Next
+               For Each goalie In rows
+                   Dim shown = goalies.Rows.Cast(Of DataGridViewRow).First(Function(g) g.Cells(0).Value = goalie(0))
+                   Assert.Equal(goalie.Take(3), shown.Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)))
+               Next
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub ARandomizedSkaterTakesTheRolledPlusMinus()
+        UI(Sub()
+               Dim form = Generated()
+               Dim skaters = form.skaterClassTable
+               skaters.CurrentCell = skaters(0, 0)
+               Invoke(form, "skaterClassTable_CellClick", skaters, New DataGridViewCellEventArgs(0, 0))
+               form.DCrandomizeName.Checked = False
+               form.DCrandomizeStats.Checked = True
+               Do
+                   Click(form.DCrandomizer)
+               Loop While randomPMnumber = 0
+               Dim skater = skaters.Rows.Cast(Of DataGridViewRow).First(Function(g) g.Cells(0).Value = form.DCPlayerName.Text)
+               Assert.Equal(randomPMnumber, skater.Cells(3).Value)
+           End Sub)
+    End Sub
+
     <Fact>
     Sub AStatBoxRefusesALetter()
         UI(Sub()
