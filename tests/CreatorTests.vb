@@ -117,6 +117,16 @@ Public Class CreatorTests
         Return form
     End Function
 
+    ''' <summary>Clicks a row of a class table as a user's click does.</summary>
+    Private Shared Sub ClickRow(form As Creator, grid As DataGridView, row As Integer)
+        grid.CurrentCell = grid(0, row)
+        Invoke(form, grid.Name & "_CellClick", grid, New DataGridViewCellEventArgs(0, row))
+    End Sub
+
+    Private Shared Function Named(grid As DataGridView, name As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).First(Function(g) g.Cells(0).Value = name)
+    End Function
+
     <Fact>
     Sub ClickingOneGoalieAfterAnotherKeepsTheirGamesAndAdjustments()
         UI(Sub()
@@ -128,13 +138,10 @@ Public Class CreatorTests
                        goalies(c, r).Value = rows(r)(c)
                    Next
                Next
-               For Each clicked In {0, 1}
-                   goalies.CurrentCell = goalies(0, clicked)
-                   Invoke(form, "goalieClassTable_CellClick", goalies, New DataGridViewCellEventArgs(0, clicked))
-               Next
+               ClickRow(form, goalies, 0)
+               ClickRow(form, goalies, 1)
                For Each goalie In rows
-                   Dim shown = goalies.Rows.Cast(Of DataGridViewRow).First(Function(g) g.Cells(0).Value = goalie(0))
-                   Assert.Equal(goalie.Take(3), shown.Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)))
+                   Assert.Equal(goalie.Take(3), Named(goalies, goalie(0)).Cells.Cast(Of DataGridViewCell).Take(3).Select(Function(c) CStr(c.Value)))
                Next
            End Sub)
     End Sub
@@ -143,16 +150,13 @@ Public Class CreatorTests
     Sub ARandomizedSkaterTakesTheRolledPlusMinus()
         UI(Sub()
                Dim form = Generated()
-               Dim skaters = form.skaterClassTable
-               skaters.CurrentCell = skaters(0, 0)
-               Invoke(form, "skaterClassTable_CellClick", skaters, New DataGridViewCellEventArgs(0, 0))
+               ClickRow(form, form.skaterClassTable, 0)
                form.DCrandomizeName.Checked = False
                form.DCrandomizeStats.Checked = True
                Do
                    Click(form.DCrandomizer)
                Loop While randomPMnumber = 0
-               Dim skater = skaters.Rows.Cast(Of DataGridViewRow).First(Function(g) g.Cells(0).Value = form.DCPlayerName.Text)
-               Assert.Equal(randomPMnumber, skater.Cells(3).Value)
+               Assert.Equal(randomPMnumber, Named(form.skaterClassTable, form.DCPlayerName.Text).Cells(3).Value)
            End Sub)
     End Sub
 
