@@ -20,7 +20,8 @@ Partial Public Class GameScreen
         speeed = 20
         StopAutoPeriod.Checked = False
         Timer1.Interval = speeed
-        CheckBox1.Checked = True
+        ' Autoroll is turned on when the panel closes, which restores the state kept here.
+        wasAutopilot = True
         vcontrol.SelectedIndex = 1
         hcontrol.SelectedIndex = 1
     End Sub

@@ -109,18 +109,23 @@ Partial Public Class GameScreen
         For tries As Integer = 0 To 3
             Dim line As Integer = (faceoffline - 1 + tries) Mod 4 + 1
             For row As Integer = 0 To 19
-                Dim grid As DataGridView
-                If visitors Then
-                    grid = If(row < 10, visitoroffense, visitordefense)
-                Else
-                    grid = If(row < 10, Homeoffense, Homedefense)
-                End If
+                Dim grid As DataGridView = Rostergrid(visitors, row)
                 If CStr(grid(1, row Mod 10).Value) = CStr(line) And Dressed(visitors, row) Then
                     Return grid(0, row Mod 10).Value
                 End If
             Next
         Next
         Return ""
+    End Function
+
+    ''' <summary>
+    ''' The grid that holds roster row 0 to 19 of a side: forwards, then defence.
+    ''' </summary>
+    Private Function Rostergrid(visitors As Boolean, row As Integer) As DataGridView
+        If visitors Then
+            Return If(row < 10, visitoroffense, visitordefense)
+        End If
+        Return If(row < 10, Homeoffense, Homedefense)
     End Function
 
     ''' <summary>
@@ -158,7 +163,9 @@ Partial Public Class GameScreen
     ''' the puck out of play, a turnover or a battle on the boards. The rest are the carries and
     ''' passes that the zone allows: dump-ins, long passes and breakaways from the defending end
     ''' and the neutral zone only, and, for a side on the power play outside the attacking zone,
-    ''' the rushes that its power-play branches handle.
+    ''' the rushes that its power-play branches handle. The strategy of the side with the puck
+    ''' shifts those ranges by three: Aggressive (A) toward carries, long passes and breakaways,
+    ''' Conservative (C) toward safe passes and dump-ins.
     ''' </summary>
     Function Actionchartplay() As String
         Dim chart As Integer = reddice * 10 + whitedice
@@ -174,6 +181,8 @@ Partial Public Class GameScreen
             defending = zone = 4
             powerplay = HPOWERPLAY Or HPOWERPLAY2
         End If
+        Dim strategy As String = If(vpossession, VSTRATEGYBOX.Text, HSTRATEGYBOX.Text)
+        Dim lean As Integer = If(strategy = "A", 3, If(strategy = "C", -3, 0))
         Select Case chart
             Case 0 To 7
                 Return "Penaltyroll"
@@ -188,11 +197,11 @@ Partial Public Class GameScreen
             Select Case chart
                 Case 29 To 52
                     Return "Carryone"
-                Case 53 To 66
+                Case 53 To 66 + lean
                     Return "Carrytwo"
-                Case 67 To 82
+                Case 67 + lean To 82 - lean
                     Return "Passoneclean"
-                Case 83 To 92
+                Case 83 - lean To 92
                     Return "Passtwoclean"
                 Case Else
                     Return "Passtwo"
@@ -201,9 +210,9 @@ Partial Public Class GameScreen
             Select Case chart
                 Case 29 To 60
                     Return "Carryone"
-                Case 61 To 88
+                Case 61 To 88 + lean
                     Return "Carrytwo"
-                Case 89 To 95
+                Case 89 + lean To 95 - lean
                     Return "DumpthePuck"
                 Case Else
                     Return "Breakawaypass"
@@ -212,17 +221,17 @@ Partial Public Class GameScreen
             Select Case chart
                 Case 29 To 44
                     Return "Carryone"
-                Case 45 To 56
+                Case 45 To 56 + lean
                     Return "Carrytwo"
-                Case 57 To 70
+                Case 57 + lean To 70 - lean
                     Return "Passoneclean"
-                Case 71 To 78
+                Case 71 - lean To 78
                     Return "Passtwoclean"
                 Case 79 To 84
                     Return "Passtwo"
-                Case 85 To 93
+                Case 85 To 93 - lean
                     Return "DumpthePuck"
-                Case 94 To 97
+                Case 94 - lean To 97
                     Return "Breakawaypass"
                 Case Else
                     Return "Breakawaycarry"
@@ -231,13 +240,13 @@ Partial Public Class GameScreen
             Select Case chart
                 Case 29 To 48
                     Return "Carryone"
-                Case 49 To 62
+                Case 49 To 62 + lean
                     Return "Carrytwo"
-                Case 63 To 80
+                Case 63 + lean To 80
                     Return "Passoneclean"
-                Case 81 To 91
+                Case 81 To 91 - lean
                     Return "DumpthePuck"
-                Case 92 To 96
+                Case 92 - lean To 96
                     Return "Breakawaypass"
                 Case Else
                     Return "Breakawaycarry"
@@ -372,8 +381,7 @@ Partial Public Class GameScreen
             If whitedice < 3 Then
                 pxp.Text = pxp.Text & " PING! Off the post! The puck is loose..."
                 Pipesound()
-                aftershot = True
-                Boardbattle()
+                Loosepuck()
             Else
                 pxp.Text = pxp.Text & " Wide of the net... it's gathered by "
                 Wideshotsound()
@@ -405,14 +413,24 @@ Partial Public Class GameScreen
                 Case 7
                     pxp.Text = pxp.Text & " " & goalie & " can't hold it, the puck is loose!"
                     Puckloosesound()
-                    aftershot = True
-                    Boardbattle()
+                    Loosepuck()
                 Case Else
                     hurtgoalie = goalie
                     pxp.Text = pxp.Text & " It catches " & goalie & " up high! "
                     Posthurt()
             End Select
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A shot that leaves the puck loose goes to a battle on the boards, whose text follows the
+    ''' shot's result in the line.
+    ''' </summary>
+    Private Sub Loosepuck()
+        Dim shot As String = pxp.Text
+        aftershot = True
+        Boardbattle()
+        pxp.Text = shot & " " & pxp.Text
     End Sub
 
     ''' <summary>
@@ -455,7 +473,8 @@ Partial Public Class GameScreen
 
     ''' <summary>
     ''' Counts a shot on goal for the shooting side (total, scoreboard, team stat box) and, with a
-    ''' goalie in net, for him: shots, goals against or saves, save percentage, his scoresheet row.
+    ''' goalie in net, for him: shots, goals against or saves, save percentage, his scoresheet row,
+    ''' which lights up as a skater's does.
     ''' </summary>
     Private Sub Shotongoal(visitors As Boolean, inNet As Integer, scored As Boolean)
         If visitors Then
@@ -480,14 +499,15 @@ Partial Public Class GameScreen
         sheet(1, inNet - 1).Value = shots
         sheet(2, inNet - 1).Value = saves
         sheet(3, inNet - 1).Value = Gamefield(goalie & "svp").GetValue(Nothing)
+        Lightrow(sheet, inNet - 1)
     End Sub
 
     ''' <summary>
     ''' The puck carrier's goal: score and scoreboard, the scorer's goal and his assistants'
-    ''' assists (with points and, at even strength or short-handed, +/-) on the scoresheets, the
-    ''' period's goals, power-play and short-handed goals (a power-play goal ends the short side's
-    ''' earliest minor), the game-winning goal, the scoring summary and the horn. A centre-ice
-    ''' faceoff follows; in overtime the goal ends the game.
+    ''' assists with points and, at even strength or short-handed, both sides' +/- on the
+    ''' scoresheets, the period's goals, power-play and short-handed goals (a power-play goal ends
+    ''' the short side's earliest minor), the game-winning goal, the scoring summary and the horn.
+    ''' A centre-ice faceoff follows; in overtime the goal ends the game.
     ''' </summary>
     Sub Goalscored()
         Dim visitors As Boolean = vpossession
@@ -509,15 +529,20 @@ Partial Public Class GameScreen
             hgoal(hscore) = CStr(scorer)
         End If
         ClearGWG()
-        Creditpoint(visitors, scorer, "g", 1, powerplay)
+        Creditpoint(visitors, scorer, "g", 1)
         Dim assists As String = ""
+        Dim onscore As New List(Of Integer) From {scorer}
         For Each helper As String In {assist1, assist2}
             Dim slot As Integer = Playerslot(visitors, helper)
             If helper <> "" AndAlso helper <> puckcarrier AndAlso slot > 0 AndAlso Not assists.Contains(helper) Then
-                Creditpoint(visitors, slot, "a", 2, powerplay)
+                Creditpoint(visitors, slot, "a", 2)
+                onscore.Add(slot)
                 assists = If(assists = "", helper, assists & ", " & helper)
             End If
         Next
+        If Not powerplay Then
+            Creditplusminus(visitors, onscore)
+        End If
 
         Dim row As Integer = If(visitors, 2, 3)
         TeamStatBox(Math.Min(period, 4) + 1, row).Value = Addtostat(side & Math.Min(period, 4) & "pgoals", 1)
@@ -561,14 +586,38 @@ Partial Public Class GameScreen
     End Sub
 
     ''' <summary>
-    ''' A goal (column 1) or an assist (column 2) for the player in a slot, with its point and, unless
-    ''' on the power play, its +/-, on his scoresheet row.
+    ''' A goal (column 1) or an assist (column 2) for the player in a slot, with its point, on his
+    ''' scoresheet row.
     ''' </summary>
-    Private Sub Creditpoint(visitors As Boolean, slot As Integer, stat As String, column As Integer, powerplay As Boolean)
+    Private Sub Creditpoint(visitors As Boolean, slot As Integer, stat As String, column As Integer)
         If slot = 0 Then
             Exit Sub
         End If
-        Dim side As String = If(visitors, "v", "h")
+        Creditstat(visitors, slot, stat, column, 1)
+        Creditstat(visitors, slot, "p", 3, 1)
+    End Sub
+
+    ''' <summary>
+    ''' +/- at a goal that is not a power-play goal: +1 to each skater of the scoring side on the
+    ''' ice, -1 to each of the side scored on. On the ice are the dressed skaters of the line of
+    ''' the last faceoff and, for the scoring side, the scorer and his assistants (slots).
+    ''' </summary>
+    Private Sub Creditplusminus(visitors As Boolean, slots As List(Of Integer))
+        For Each side As Boolean In {visitors, Not visitors}
+            For row As Integer = 0 To 19
+                Dim grid As DataGridView = Rostergrid(side, row)
+                If (CStr(grid(1, row Mod 10).Value) = CStr(faceoffline) And Dressed(side, row)) Or (side = visitors And slots.Contains(row + 1)) Then
+                    Creditstat(side, row + 1, "pm", 4, If(side = visitors, 1, -1))
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds an amount to a player's game counter (such as v3g or h14pm) and shows the total in a
+    ''' column of his scoresheet row, which lights up.
+    ''' </summary>
+    Private Sub Creditstat(visitors As Boolean, slot As Integer, stat As String, column As Integer, amount As Integer)
         Dim sheet As DataGridView
         If slot > 10 Then
             sheet = If(visitors, vdscoresheet, hdscoresheet)
@@ -576,11 +625,14 @@ Partial Public Class GameScreen
             sheet = If(visitors, voscoresheet, hoscoresheet)
         End If
         Dim row As Integer = (slot - 1) Mod 10
-        sheet(column, row).Value = Addtostat(side & slot & stat, 1)
-        sheet(3, row).Value = Addtostat(side & slot & "p", 1)
-        If Not powerplay Then
-            sheet(4, row).Value = Addtostat(side & slot & "pm", 1)
-        End If
+        sheet(column, row).Value = Addtostat(If(visitors, "v", "h") & slot & stat, amount)
+        Lightrow(sheet, row)
+    End Sub
+
+    ''' <summary>
+    ''' A scoresheet row's text turns from black to light yellow once it has something to show.
+    ''' </summary>
+    Private Sub Lightrow(sheet As DataGridView, row As Integer)
         sheet.Rows(row).DefaultCellStyle.ForeColor = Color.LightYellow
         sheet.Rows(row).DefaultCellStyle.SelectionForeColor = Color.LightYellow
     End Sub

@@ -48,6 +48,26 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Sub TheStrategyOfTheSideWithThePuckShiftsTheChart()
+        UI(Sub()
+               Dim game = NewGame()
+               Dim play = Function(roll As Integer)
+                              reddice = roll \ 10 : whitedice = roll Mod 10
+                              Return game.Actionchartplay()
+                          End Function
+               vpossession = True : zone = 1
+               game.htempobox.SelectedIndex = 2
+               Assert.Equal({"Passoneclean", "DumpthePuck"}, {play(58), play(92)})
+               game.vtempobox.SelectedIndex = 1
+               Assert.Equal({"Carrytwo", "Breakawaypass"}, {play(58), play(92)})
+               game.vtempobox.SelectedIndex = 2
+               Assert.Equal({"Passoneclean", "DumpthePuck"}, {play(55), play(95)})
+               vpossession = False : zone = 3
+               Assert.Equal({"Passoneclean", "DumpthePuck"}, {play(61), play(93)})
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub AGoalCountsForTheScorerHisAssistantsAndAgainstTheGoalie()
         UI(Sub()
                Dim game = NewGame()
@@ -70,6 +90,40 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Sub AnEvenStrengthGoalGivesTheLineScoredOnAMinusAndAPowerPlayGoalNone()
+        UI(Sub()
+               Dim game = NewGame()
+               ' Each skater's line, name and +/- on his scoresheet row.
+               Dim skaters = Function(grids As DataGridView(), sheets As DataGridView())
+                                 Return Enumerable.Range(0, 20).Select(Function(r) {CStr(grids(r \ 10)(1, r Mod 10).Value), CStr(grids(r \ 10)(0, r Mod 10).Value), CStr(sheets(r \ 10)(4, r Mod 10).Value)}).ToList()
+                             End Function
+               faceoffline = 2
+               For Each powerplay In {False, True}
+                   VPOWERPLAY = powerplay
+                   vpossession = True : puckcarrier = "VIS Skater0" : shotrating = 200 : reddice = 0 : whitedice = 0
+                   game.Shotresult()
+                   Assert.All(skaters({game.Homeoffense, game.Homedefense}, {game.hoscoresheet, game.hdscoresheet}), Sub(s) Assert.Equal(If(s(0) = "2", "-1", "0"), s(2)))
+                   Assert.All(skaters({game.visitoroffense, game.visitordefense}, {game.voscoresheet, game.vdscoresheet}), Sub(s) Assert.Equal(If(s(0) = "2" Or s(1) = "VIS Skater0", "1", "0"), s(2)))
+               Next
+               VPOWERPLAY = False
+               Assert.Equal({0, -1}, {h1pm, h11pm})
+               Assert.Equal(Drawing.Color.LightYellow, game.hdscoresheet.Rows(0).DefaultCellStyle.ForeColor)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Sub ALoosePuckKeepsTheShotsResultAheadOfTheBoardBattle()
+        UI(Sub()
+               Dim game = NewGame()
+               game.pxp.Text = "VIS Skater3 SHOOTS!"
+               vpossession = True : puckcarrier = "VIS Skater3" : shotrating = 0 : reddice = 9 : whitedice = 9 : yellowdice = 7
+               game.Shotresult()
+               Assert.StartsWith("VIS Skater3 SHOOTS! ", game.pxp.Text)
+               Assert.Matches("can't hold it, the puck is loose! \S", game.pxp.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub ASaveCountsAShotAndNoGoalAndAMissCountsNeither()
         UI(Sub()
                Dim game = NewGame()
@@ -82,6 +136,7 @@ Public Class EngineTests
                Assert.Equal("1", CStr(game.hoscoresheet(0, 4).Value))
                Dim inNet = If(vgoalie1in, 0, If(vgoalie2in, 1, 2))
                Assert.Equal({"0", "1", "1", "100"}, Enumerable.Range(0, 4).Select(Function(c) CStr(game.vgscoresheet(c, inNet).Value)))
+               Assert.Equal(Drawing.Color.LightYellow, game.vgscoresheet.Rows(inNet).DefaultCellStyle.ForeColor)
                vpossession = False : puckcarrier = "HOM Skater4" : reddice = 9 : whitedice = 9 : yellowdice = 9
                game.Shotresult()
                Assert.Equal(1, hshots)

@@ -20,6 +20,18 @@ Public Class SaveStatsTests
     End Sub
 
     <Fact>
+    Sub QuickAutoSimKeepsAutorollOnWhenTheOptionsClose()
+        UI(Sub()
+               Dim game = NewGame()
+               Click(game.Button5)
+               Click(game.Button6)
+               Click(game.Button5)
+               Assert.True(game.CheckBox1.Checked)
+               game.TabchangerDISABLE.Checked = False
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub TheStarsFollowTheirRatings()
         UI(Sub()
                Dim game = NewGame()
