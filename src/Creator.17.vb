@@ -314,6 +314,7 @@ Partial Public Class Creator
         ' Column order is fixed by the DataTable. The save routine and the edit handlers address
         ' cells by index 0 to 5.
         skaterClassTable.DataSource = DataTableName2
+        skaterClassTable.BindingContext(DataTableName2).EndCurrentEdit()
 
         skaterClassTable.Columns(0).Width = 137
 
@@ -381,6 +382,7 @@ Partial Public Class Creator
         Loop
 
         goalieClassTable.DataSource = goalieDatatableName2
+        goalieClassTable.BindingContext(goalieDatatableName2).EndCurrentEdit()
 
         goalieClassTable.Columns(0).Width = 145
         goalieClassTable.Columns(1).Width = 35

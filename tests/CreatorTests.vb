@@ -161,6 +161,29 @@ Public Class CreatorTests
     End Sub
 
     <Fact>
+    Sub AnEditedTopRowSortsToItsNewPlace()
+        UI(Sub()
+               Dim form = Generated()
+               Dim skaters = form.skaterClassTable
+               Dim goalies = form.goalieClassTable
+               Dim values = Function(grid As DataGridView, column As Integer) grid.Rows.Cast(Of DataGridViewRow).Select(Function(g) CInt(g.Cells(column).Value)).ToList()
+               ClickRow(form, skaters, 0)
+               Dim edited = form.DCPlayerName.Text
+               form.fieldPTSgp.Text = "0"
+               ClickRow(form, skaters, 1)
+               Assert.Equal(values(skaters, 1).OrderByDescending(Function(v) v), values(skaters, 1))
+               Assert.Equal(0, CInt(Named(skaters, edited).Cells(1).Value))
+               ClickRow(form, goalies, 0)
+               edited = form.DCPlayerName.Text
+               Dim adjustment = If(CInt(goalies(2, 0).Value) = 2, -8, 2)
+               form.ComboBoxGadj.SelectedItem = adjustment
+               ClickRow(form, goalies, 1)
+               Assert.Equal(values(goalies, 2).OrderBy(Function(v) v), values(goalies, 2))
+               Assert.Equal(adjustment, CInt(Named(goalies, edited).Cells(2).Value))
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub AStatBoxRefusesALetter()
         UI(Sub()
                Dim form = Editor(False)
