@@ -377,12 +377,12 @@ Partial Public Class GameScreen
             Else
                 HshotANTIcredit()
             End If
-            Hidemarkers()
             If whitedice < 3 Then
                 pxp.Text = pxp.Text & " PING! Off the post! The puck is loose..."
                 Pipesound()
                 Loosepuck()
             Else
+                Hidemarkers()
                 pxp.Text = pxp.Text & " Wide of the net... it's gathered by "
                 Wideshotsound()
                 Drebound()
@@ -630,11 +630,13 @@ Partial Public Class GameScreen
     End Sub
 
     ''' <summary>
-    ''' A scoresheet row's text turns from black to light yellow once it has something to show.
+    ''' A scoresheet row's text turns from black to light yellow once it has something to show,
+    ''' and the whole row is repainted (Mono repaints only the cells written since).
     ''' </summary>
     Private Sub Lightrow(sheet As DataGridView, row As Integer)
         sheet.Rows(row).DefaultCellStyle.ForeColor = Color.LightYellow
         sheet.Rows(row).DefaultCellStyle.SelectionForeColor = Color.LightYellow
+        sheet.InvalidateRow(row)
     End Sub
 
     ''' <summary>

@@ -124,6 +124,24 @@ Public Class EngineTests
     End Sub
 
     <Fact>
+    Sub AShotOffThePostLeavesThePuckWhereTheShotWas()
+        UI(Sub()
+               Dim game = NewGame()
+               game.center.Visible = False : game.hcrease.Visible = True
+               ' The shooter's side wins the battle for the loose puck.
+               game.visitoroffense(3, 0).Value = "9" : game.Homedefense(3, 9).Value = "0"
+               game.pxp.Text = "VIS Skater3 SHOOTS!"
+               vpossession = True : zone = 4 : puckcarrier = "VIS Skater3" : shotrating = -100 : reddice = 0 : whitedice = 0 : yellowdice = 9
+               game.Shotresult()
+               Assert.Contains("Off the post!", game.pxp.Text)
+               Assert.True(game.hcrease.Visible)
+               Dim line = game.pxp.Text
+               game.Carryone()
+               Assert.NotEqual(line, game.pxp.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub ASaveCountsAShotAndNoGoalAndAMissCountsNeither()
         UI(Sub()
                Dim game = NewGame()
