@@ -101,9 +101,9 @@ Partial Public Class Creator
         homecolors.ForeColor = Color.FromArgb(HcolorR.Text, HcolorG.Text, HcolorB.Text)
         homeaccent.BackColor = Color.FromArgb(HaccentR.Text, HaccentG.Text, HaccentB.Text)
 
-        thirdcolors.BackColor = Color.FromArgb(HsweatR.Text, HsweatG.Text, HsweatB.Text)
-        thirdcolors.ForeColor = Color.FromArgb(HcolorR.Text, HcolorG.Text, HcolorB.Text)
-        thirdaccent.BackColor = Color.FromArgb(HaccentR.Text, HaccentG.Text, HaccentB.Text)
+        thirdcolors.BackColor = Color.FromArgb(TsweatR.Text, TsweatG.Text, TsweatB.Text)
+        thirdcolors.ForeColor = Color.FromArgb(TcolorR.Text, TcolorG.Text, TcolorB.Text)
+        thirdaccent.BackColor = Color.FromArgb(TaccentR.Text, TaccentG.Text, TaccentB.Text)
 
         'max length for team textboxes
         Teamabb.MaxLength = 4
