@@ -18,11 +18,11 @@ Partial Public Class Developer
         If System.IO.File.Exists(FileName) = True Then
                 Dim Extension As String
 
-                Extension = System.IO.Path.GetExtension(FileName)
+                Extension = System.IO.Path.GetExtension(FileName).ToLowerInvariant()
 
 
-            ' The comparison is case-sensitive, so a file whose extension differs only in case is
-            ' skipped without a message.
+            ' The extension is lowered first, so a file whose extension differs only in case is
+            ' still loaded.
             If Extension = ".pelnorix" Then
 
                 Dim objReader As New System.IO.StreamReader(FileName)
