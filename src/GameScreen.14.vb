@@ -334,6 +334,8 @@ Partial Public Class GameScreen
             ElseIf penison = "v" Or penison = "h" Then
                 penaltyname = ""
                 penaltytype = ""
+                vpenaltyname = ""
+                hpenaltyname = ""
                 ' dicer8 runs from 1 to 10, so each "< 6" check below passes half the time.
                 Dim dicer8 As Integer = Dice.Next(1, 11)
                 Select Case dice8
@@ -411,6 +413,8 @@ Partial Public Class GameScreen
             Else
                 ' On this path the results go in vpenaltyname and hpenaltyname, not penaltyname.
                 Dim dicer8 As Integer = Dice.Next(1, 11)
+                penaltyname = ""
+                penaltytype = ""
                 vpenaltyname = ""
                 vpenaltytype = ""
                 hpenaltyname = ""
@@ -473,7 +477,7 @@ Partial Public Class GameScreen
             If penison = "n" Or penaltyname = "injurylo" Or vpenaltyname = "injurybo" Then
                 'Do nothing
             ElseIf penison = "v" Then
-                If penaltyname = "fighting" Then
+                If penaltyname = "fighting" Or penaltytype = "cmin" Then
                     If vpen1check <> "---" And vpen2check <> "---" And vpen3check <> "---" And vpen4check <> "---" Then
                         penison = "n"
                     End If
@@ -486,7 +490,7 @@ Partial Public Class GameScreen
                     End If
                 End If
             ElseIf penison = "h" Then
-                If penaltyname = "fighting" Then
+                If penaltyname = "fighting" Or penaltytype = "cmin" Then
                     If vpen1check <> "---" And vpen2check <> "---" And vpen3check <> "---" And vpen4check <> "---" Then
                         penison = "n"
                     End If
