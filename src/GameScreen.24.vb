@@ -342,17 +342,21 @@ line1951:
         ' A pending rare penalty overrides whatever was rolled above. It sets penison to its side
         ' and clears the other side's player and penalty fields.
         If RAREPENSIDE = "v" Then
-            vpenaltyname = RAREPENSIDE
+            vpenaltyname = RAREPENNAME
             vpenname = RAREPENPLAYER
             vpenaltytype = RAREPENTYPE
+            penaltyname = RAREPENNAME
+            penaltytype = RAREPENTYPE
             penison = "v"
             hpenaltyname = ""
             hpenaltytype = ""
             hpenname = ""
         ElseIf RAREPENSIDE = "h" Then
-            hpenaltyname = RAREPENSIDE
+            hpenaltyname = RAREPENNAME
             hpenname = RAREPENPLAYER
             hpenaltytype = RAREPENTYPE
+            penaltyname = RAREPENNAME
+            penaltytype = RAREPENTYPE
             penison = "h"
             vpenaltyname = ""
             vpenaltytype = ""
@@ -626,7 +630,7 @@ line1951:
                         penison = "n"
                         GoTo line1026
                     End If
-                    pxp.Text = "Also, " & vpenname & " is down on the ice, injured for " & hraw(129) & "..."
+                    pxp.Text = "Also, " & vpenname & " is down on the ice, injured for " & vraw(129) & "..."
                     vinjurytwo = True
                     fightorinjury = True
                     GoTo line1026
