@@ -468,7 +468,7 @@ Partial Public Class GameScreen
 
 
             ElseIf penison = "v" Then
-                If penaltyname = "fighting" Then
+                If penaltyname = "fighting" Or penaltytype = "cmin" Then
                     ' A penalty is dropped when the team that would serve it has all four slots
                     ' filled, and a fight needs a free slot on both teams. So when a single minor
                     ' reaches the last Else of the slot search below, slot 4 is the free one.
@@ -485,7 +485,7 @@ Partial Public Class GameScreen
                 End If
 
             ElseIf penison = "h" Then
-                If penaltyname = "fighting" Then
+                If penaltyname = "fighting" Or penaltytype = "cmin" Then
                     If vpen1check <> "---" And vpen2check <> "---" And vpen3check <> "---" And vpen4check <> "---" Then
                         penison = "n"
                     End If
