@@ -31,11 +31,12 @@ Partial Public Class GameScreen
         ' Any exception stops writing at the point where it happens. Everything written before
         ' that stays in the file because of AutoFlush. The folder setting below is updated only
         ' when every section wrote without an exception.
+        Dim myWriter As IO.StreamWriter = Nothing
         Try 'Try user text file writing
 
             ' With AutoFlush on, each Write and WriteLine reaches the file straight away rather
             ' than waiting for Close.
-            Dim myWriter As New IO.StreamWriter(savetextbox.FileName) : myWriter.AutoFlush = True 'Writes lines to text file
+            myWriter = New IO.StreamWriter(savetextbox.FileName) : myWriter.AutoFlush = True 'Writes lines to text file
 
             If TXTnotes.Checked = True Then
                 ' Only an empty string or a single space counts as no notes. Any other text,
@@ -2084,7 +2085,9 @@ Partial Public Class GameScreen
             myWriter.Close()
 
         Catch ex As Exception 'End Try user text file writing
-
+            MessageBox.Show(ex.Message, "Save")
+        Finally
+            If myWriter IsNot Nothing Then myWriter.Dispose()
         End Try
 
     End Sub
