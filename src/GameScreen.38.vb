@@ -168,7 +168,9 @@ Partial Public Class GameScreen
 
         If hcpucontrol = True Then
             htempobox.SelectedIndex = 0
-            If VSTRATEGYBOX.Text = "C" Then
+            If faceoff = True Then
+
+            ElseIf VSTRATEGYBOX.Text = "C" Then
                 If zone = 1 Then
                     htempobox.SelectedIndex = 1
                 Else
