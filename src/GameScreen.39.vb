@@ -3237,6 +3237,8 @@ Partial Public Class GameScreen
 
                     Passsound()
 
+                    aftershot = False
+
                     delpengo = True
 
                     ' The steal lands on the same three spots as a completed long pass, in
@@ -3456,7 +3458,7 @@ Partial Public Class GameScreen
         ' From here the end of the play is settled. When aftershot is still True nothing below
         ' runs: no Checkclock, no whistle and no power-play clearing. Only some routes above
         ' set aftershot to False. The others keep the value it had on entry: every home clean
-        ' pass, the home long-pass interception, the visitor's clean zone-4 and long passes,
+        ' pass, the visitor's clean zone-4 and long passes,
         ' and the DumpthePuck route.
         If aftershot = True Then
 
