@@ -39,9 +39,9 @@ Partial Public Class GameScreen
 
         Next A
 
-        ' A logo is looked for only when hraw has more than 165 entries. Shorter team data always
+        ' A logo is looked for only when hraw has more than 166 entries. Shorter team data always
         ' leaves the centre-ice image hidden.
-        If A > 165 Then
+        If A > 166 Then
             ' A value of "x" hides the logo; any other value is taken as a file name.
             If hraw(166) = "x" Then
                 centerIceImage.Visible = False
@@ -90,6 +90,8 @@ Partial Public Class GameScreen
                             ' the picture box keeps a reference to it.
                             centerIceImage.Image = bmx
                         End Using
+                        bm.Dispose()
+                        imageAtt.Dispose()
                         centerIceImage.Visible = True
                     End If
                 Else
@@ -2175,11 +2177,11 @@ Partial Public Class GameScreen
         scores = New String() {h20sh, h20g, h20a, h20p, h20pm, h20PIM, h20notes}
         hdscoresheet.Rows.Add(scores)
 
-        scores = New String() {hg1ga, hg1sh, hg1sh, hg1svp}
+        scores = New String() {hg1ga, hg1sh, hg1sv, hg1svp}
         hgscoresheet.Rows.Add(scores)
-        scores = New String() {hg2ga, hg2sh, hg2sh, hg2svp}
+        scores = New String() {hg2ga, hg2sh, hg2sv, hg2svp}
         hgscoresheet.Rows.Add(scores)
-        scores = New String() {hg3ga, hg3sh, hg3sh, hg3svp}
+        scores = New String() {hg3ga, hg3sh, hg3sv, hg3svp}
         hgscoresheet.Rows.Add(scores)
 
 
