@@ -259,8 +259,8 @@ Partial Public Class GameScreen
             'def pair 3 v off pair 5. check passdefender's pass rating.
             'for "Visitor_Defense(0, #).Value" select correct dgv value
             If passdefender = visitordefense(0, 0).Value Then
-                ' Only the visitor defense grid is scanned for the defender here, and an unmatched
-                ' name takes row 9 of that grid.
+                ' The visitor defense grid is searched before the visitor offense grid, and an
+                ' unmatched name takes visitoroffense row 9.
                 vdefendrating = visitordefense(3, 0).Value
             ElseIf passdefender = visitordefense(0, 1).Value Then
                 vdefendrating = visitordefense(3, 1).Value
@@ -278,7 +278,28 @@ Partial Public Class GameScreen
                 vdefendrating = visitordefense(3, 7).Value
             ElseIf passdefender = visitordefense(0, 8).Value Then
                 vdefendrating = visitordefense(3, 8).Value
-            Else : vdefendrating = visitordefense(3, 9).Value
+            ElseIf passdefender = visitordefense(0, 9).Value Then
+                vdefendrating = visitordefense(3, 9).Value
+
+            ElseIf passdefender = visitoroffense(0, 0).Value Then
+                vdefendrating = visitoroffense(3, 0).Value
+            ElseIf passdefender = visitoroffense(0, 1).Value Then
+                vdefendrating = visitoroffense(3, 1).Value
+            ElseIf passdefender = visitoroffense(0, 2).Value Then
+                vdefendrating = visitoroffense(3, 2).Value
+            ElseIf passdefender = visitoroffense(0, 3).Value Then
+                vdefendrating = visitoroffense(3, 3).Value
+            ElseIf passdefender = visitoroffense(0, 4).Value Then
+                vdefendrating = visitoroffense(3, 4).Value
+            ElseIf passdefender = visitoroffense(0, 5).Value Then
+                vdefendrating = visitoroffense(3, 5).Value
+            ElseIf passdefender = visitoroffense(0, 6).Value Then
+                vdefendrating = visitoroffense(3, 6).Value
+            ElseIf passdefender = visitoroffense(0, 7).Value Then
+                vdefendrating = visitoroffense(3, 7).Value
+            ElseIf passdefender = visitoroffense(0, 8).Value Then
+                vdefendrating = visitoroffense(3, 8).Value
+            Else : vdefendrating = visitoroffense(3, 9).Value
             End If
 
             'home_pair5 and home_pair6 rating v vsitor_pair3
