@@ -297,7 +297,7 @@ Partial Public Class GameScreen
             ' Mirror of the visitor test: And binds tighter than Or, so the carrier being
             ' DELPENPLAYER, zone 1, or a full home box gives a plain stoppage instead of a
             ' penalty.
-            If puckcarrier = DELPENPLAYER Or zone = 1 Or vpen1check <> "---" And vpen2check <> "---" And vpen3check <> "---" And vpen4check <> "---" Then
+            If puckcarrier = DELPENPLAYER Or zone = 1 Or hpen1check <> "---" And hpen2check <> "---" And hpen3check <> "---" And hpen4check <> "---" Then
                 PoP()
             Else
                 pxp.Text = puckcarrier & " chips the puck up and out of play... Oh no! That's a delay of game penalty against " & puckcarrier & "!"
