@@ -237,10 +237,8 @@ Partial Public Class GameScreen
                 shotchance = True
                 If vhibb.Visible Then
                     vhibb.Visible = False
-                    ' This tests yellowdice, which now holds the row of the skater chosen above
-                    ' rather than its value on entry. For example, row 3 puts the puck on
-                    ' vhicircle and row 6 puts it on vhiwin.
-                    If yellowdice < 5 Then
+                    ' whitedice below 5 puts the puck on vhicircle; 5 or more puts it on vhiwin.
+                    If whitedice < 5 Then
                         vhicircle.Text = hraw(1)
                         vhicircle.BackColor = homename.BackColor
                         vhicircle.ForeColor = homename.ForeColor
@@ -254,8 +252,8 @@ Partial Public Class GameScreen
 
                 ElseIf vlobb.Visible Then
                     vlobb.Visible = False
-                    ' The same yellowdice row test applies on the low side.
-                    If yellowdice < 5 Then
+                    ' The same whitedice test applies on the low side.
+                    If whitedice < 5 Then
                         vlocircle.Text = hraw(1)
                         vlocircle.BackColor = homename.BackColor
                         vlocircle.ForeColor = homename.ForeColor
