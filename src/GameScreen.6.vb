@@ -3262,6 +3262,7 @@ Partial Public Class GameScreen
                         ' Interception of a long home pass by the unpenalized visitor
                         ' defender. The visitors take the puck in zone 1, their own end.
                         Passsound()
+                        aftershot = False
                         delpengo = True
                         If h3hibb.Visible Or h3circlehi.Visible Or hhibb.Visible Or hhicircle.Visible Or hhiwin.Visible Then
                             h3hibb.Visible = False
