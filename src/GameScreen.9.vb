@@ -198,6 +198,7 @@ Partial Public Class GameScreen
                         h3circlelo.ForeColor = visitorname.ForeColor
                         h3circlelo.Visible = True
                         pxp.Text = puckcarrier + " fires a long pass down the wing for " + vooffender + " across center ice..."
+                        Passsound()
                     End If
                     ' When the dice slot picked the carrier himself, the play becomes a skate. The
                     ' pass message is replaced and no assist is recorded.
@@ -1900,7 +1901,6 @@ Partial Public Class GameScreen
                                 pxp.Text = puckcarrier + " stickhandles past " + passdefender + " and bursts in with speed..."
                                 Skatesound()
                             End If
-                            Passsound()
                         Else
                             v2lobb.Visible = False
                             v2circlelo.Visible = False
@@ -1918,7 +1918,6 @@ Partial Public Class GameScreen
                                 pxp.Text = puckcarrier + " bursts in with speed down the right wing..."
                                 Skatesound()
                             End If
-                            Passsound()
                         End If
                         zone = 4
                         SwitchTab1()
