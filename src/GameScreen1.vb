@@ -100,7 +100,7 @@ Partial Public Class GameScreen
                 ' "OUT", not every non-empty status.
                 While vfaceoffgood = False
                     alternateFOwinner = visitordefense.Item(0, whitedice).Value
-                    If vdstatus(whitedice) = "OUT" Or alternateFOwinner = "" Or alternateFOwinner = vpen1check Or alternateFOwinner = vpen2check Or alternateFOwinner = vpen3check Or alternateFOwinner = vpen4check Or alternateFOwinner.Substring(0, 1) = " " Then
+                    If vdstatus(whitedice) = "OUT" OrElse alternateFOwinner = "" OrElse alternateFOwinner = vpen1check OrElse alternateFOwinner = vpen2check OrElse alternateFOwinner = vpen3check OrElse alternateFOwinner = vpen4check OrElse alternateFOwinner.Substring(0, 1) = " " Then
                         whitedice += 1
                         If whitedice = 10 Then
                             whitedice = 0
@@ -113,7 +113,7 @@ Partial Public Class GameScreen
 
                 While vfaceoffgood = False
                     alternateFOwinner = visitoroffense.Item(0, whitedice).Value
-                    If vostatus(whitedice) = "OUT" Or alternateFOwinner = "" Or alternateFOwinner = vpen1check Or alternateFOwinner = vpen2check Or alternateFOwinner = vpen3check Or alternateFOwinner = vpen4check Or alternateFOwinner.Substring(0, 1) = " " Then
+                    If vostatus(whitedice) = "OUT" OrElse alternateFOwinner = "" OrElse alternateFOwinner = vpen1check OrElse alternateFOwinner = vpen2check OrElse alternateFOwinner = vpen3check OrElse alternateFOwinner = vpen4check OrElse alternateFOwinner.Substring(0, 1) = " " Then
                         whitedice += 1
                         If whitedice = 10 Then
                             whitedice = 0
@@ -212,7 +212,7 @@ Partial Public Class GameScreen
 
                 While hfaceoffgood = False
                     alternateFOwinner = Homedefense.Item(0, whitedice).Value
-                    If hdstatus(whitedice) = "OUT" Or alternateFOwinner = "" Or alternateFOwinner = hpen1check Or alternateFOwinner = hpen2check Or alternateFOwinner = hpen3check Or alternateFOwinner = hpen4check Or alternateFOwinner.Substring(0, 1) = " " Then
+                    If hdstatus(whitedice) = "OUT" OrElse alternateFOwinner = "" OrElse alternateFOwinner = hpen1check OrElse alternateFOwinner = hpen2check OrElse alternateFOwinner = hpen3check OrElse alternateFOwinner = hpen4check OrElse alternateFOwinner.Substring(0, 1) = " " Then
                         whitedice += 1
                         If whitedice = 10 Then
                             whitedice = 0
@@ -225,7 +225,7 @@ Partial Public Class GameScreen
 
                 While hfaceoffgood = False
                     alternateFOwinner = Homeoffense.Item(0, whitedice).Value
-                    If hostatus(whitedice) = "OUT" Or alternateFOwinner = "" Or alternateFOwinner = hpen1check Or alternateFOwinner = hpen2check Or alternateFOwinner = hpen3check Or alternateFOwinner = hpen4check Or alternateFOwinner.Substring(0, 1) = " " Then
+                    If hostatus(whitedice) = "OUT" OrElse alternateFOwinner = "" OrElse alternateFOwinner = hpen1check OrElse alternateFOwinner = hpen2check OrElse alternateFOwinner = hpen3check OrElse alternateFOwinner = hpen4check OrElse alternateFOwinner.Substring(0, 1) = " " Then
                         whitedice += 1
                         If whitedice = 10 Then
                             whitedice = 0
