@@ -194,15 +194,15 @@ Public Class Intro
                         ' Age is tested before it is raised. For example, a goalie aged 35 with
                         ' field 3 at 1 gets 2 and is saved aged 36; this path never leaves field 3
                         ' above 2.
+                        Dim field3 As String = vraw(i + 3)
                         If CInt(vraw(i + 4)) > 34 Then
-                            ' This writes into vraw, so saving again without reloading raises
-                            ' field 3 again.
-                            vraw(i + 3) = CStr(CInt(vraw(i + 3)) + 1)
-                            If CInt(vraw(i + 3)) > 2 Then
-                                vraw(i + 3) = CStr(2)
+                            ' This works on a copy, so vraw keeps the loaded value of field 3.
+                            field3 = CStr(CInt(vraw(i + 3)) + 1)
+                            If CInt(field3) > 2 Then
+                                field3 = CStr(2)
                             End If
                         End If
-                        sw.WriteLine(vraw(i) + "," + vraw(i + 1) + "," + vraw(i + 2) + "," + vraw(i + 3) + "," + CStr(CInt(vraw(i + 4)) + 1) + "," + vraw(i + 5) + "," + vraw(i + 6) + "," + vraw(i + 7) + "," + vraw(i + 8) + ",")
+                        sw.WriteLine(vraw(i) + "," + vraw(i + 1) + "," + vraw(i + 2) + "," + field3 + "," + CStr(CInt(vraw(i + 4)) + 1) + "," + vraw(i + 5) + "," + vraw(i + 6) + "," + vraw(i + 7) + "," + vraw(i + 8) + ",")
                     End If
 
                     i += 9
