@@ -324,7 +324,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString()")>  _
         Public Property InitialVisitor() As String
             Get
-                Return CType(Me("InitialVisitor"),String)
+                Return DesktopIfDefault(CType(Me("InitialVisitor"),String))
             End Get
             Set
                 Me("InitialVisitor") = value
@@ -336,7 +336,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString()")>  _
         Public Property InitialHome() As String
             Get
-                Return CType(Me("InitialHome"),String)
+                Return DesktopIfDefault(CType(Me("InitialHome"),String))
             End Get
             Set
                 Me("InitialHome") = value
@@ -348,7 +348,7 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString()")>  _
         Public Property InitialSave() As String
             Get
-                Return CType(Me("InitialSave"),String)
+                Return DesktopIfDefault(CType(Me("InitialSave"),String))
             End Get
             Set
                 Me("InitialSave") = value
@@ -360,12 +360,19 @@ Namespace My
          Global.System.Configuration.DefaultSettingValueAttribute("Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString()")>  _
         Public Property InitialCSV() As String
             Get
-                Return CType(Me("InitialCSV"),String)
+                Return DesktopIfDefault(CType(Me("InitialCSV"),String))
             End Get
             Set
                 Me("InitialCSV") = value
             End Set
         End Property
+        
+        Private Shared Function DesktopIfDefault(ByVal value As String) As String
+            If value = "Environment.GetFolderPath(Environment.SpecialFolder.Desktop).ToString()" Then
+                Return Global.System.Environment.GetFolderPath(Global.System.Environment.SpecialFolder.Desktop)
+            End If
+            Return value
+        End Function
     End Class
 End Namespace
 
