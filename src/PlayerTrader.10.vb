@@ -44,13 +44,13 @@ Partial Public Class PlayerTrader
         If (vFAFname.Text = "" Or vFAFname.Text = " " Or vFAFname.Text = "  " Or vFAFname.Text = "   ") Then
             MsgBox("Please name the free agent file.", vbOKOnly, "PELNORIX Hockey")
         Else
-            visitorlocale.Text = "F~A~F"
-            Label2.Text = "(" & vFAFlength.SelectedItem & " games)"
             Dim inputFile As New SaveFileDialog
             inputFile.FileName = vFAFname.Text
             inputFile.Filter = "Free Agency Files (*.xegf)|*.xegf"
             inputFile.Title = "Save"
-            inputFile.ShowDialog()
+            If inputFile.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
 
             Try
                 Dim newFile As New StreamWriter(inputFile.FileName)
@@ -62,7 +62,11 @@ Partial Public Class PlayerTrader
                 newFile.WriteLine("--END--,")
                 newFile.Close()
             Catch ex As Exception
+                MsgBox(ex.Message, vbOKOnly, "PELNORIX Hockey")
+                Exit Sub
             End Try
+            visitorlocale.Text = "F~A~F"
+            Label2.Text = "(" & vFAFlength.SelectedItem & " games)"
             ' Builds the same text as the file with the line breaks removed. Splitting on ","
             ' gives nine elements: 0 is the name, 1 is F~A~F, 2 is the level index, 3 is x, 4 is
             ' the length, 5 to 7 are the section markers, and 8 is an empty string left by the
@@ -112,13 +116,13 @@ Partial Public Class PlayerTrader
         If (hFAFname.Text = "" Or hFAFname.Text = " " Or hFAFname.Text = "  " Or hFAFname.Text = "   ") Then
             MsgBox("Please name the free agent file.", vbOKOnly, "PELNORIX Hockey")
         Else
-            homelocale.Text = "F~A~F"
-            Label4.Text = "(" & hFAFlength.SelectedItem & " games)"
             Dim inputFile As New SaveFileDialog
             inputFile.FileName = hFAFname.Text
             inputFile.Filter = "Free Agency Files (*.xegf)|*.xegf"
             inputFile.Title = "Save"
-            inputFile.ShowDialog()
+            If inputFile.ShowDialog() <> DialogResult.OK Then
+                Exit Sub
+            End If
 
             Try
                 Dim newFile As New StreamWriter(inputFile.FileName)
@@ -128,7 +132,11 @@ Partial Public Class PlayerTrader
                 newFile.WriteLine("--END--,")
                 newFile.Close()
             Catch ex As Exception
+                MsgBox(ex.Message, vbOKOnly, "PELNORIX Hockey")
+                Exit Sub
             End Try
+            homelocale.Text = "F~A~F"
+            Label4.Text = "(" & hFAFlength.SelectedItem & " games)"
             Dim input As String = hFAFname.Text & ",F~A~F," & hFAFlevel.SelectedIndex & ",x," & hFAFlength.SelectedItem & ",--SKATERS--,--GOALIES--,--END--,"
             hraw = input.Split(",")
             homeoffense.Rows.Clear()
