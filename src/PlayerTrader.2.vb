@@ -22,9 +22,8 @@ Partial Public Class PlayerTrader
         If IO.File.Exists(filename) Then
             ' GetExtension returns the extension with its leading dot, and the comparisons rely on
             ' that.
-            Dim ext As String = System.IO.Path.GetExtension(filename)
-            ' This comparison is case-sensitive. A file ending ".PELNORIX" or ".Xegf" matches neither,
-            ' and the handler does nothing.
+            Dim ext As String = System.IO.Path.GetExtension(filename).ToLowerInvariant()
+            ' The extension is lowered first, so a file ending ".PELNORIX" or ".Xegf" matches too.
             If ext = ".pelnorix" Or ext = ".xegf" Then
                 Dim objReader As StreamReader
                 objReader = New StreamReader(filename)
