@@ -469,6 +469,9 @@ Partial Public Class PlayerTrader
                         htradedGP = homedefense(2, i).Value
                         htradedADJ = homedefense(3, i).Value
                         htradedAGE = homedefense(4, i).Value
+                        If htradedADJ = " " Or htradedADJ = "" Then
+                            htradedADJ = 2
+                        End If
                     End If
                     i = i + 1
                 End While
