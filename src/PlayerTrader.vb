@@ -25,9 +25,9 @@ Partial Public Class PlayerTrader
         fil = OpenFileDialog1.FileName
         Dim ext As String
         If File.Exists(fil) Then
-            ext = Path.GetExtension(fil)
-            ' This comparison is case-sensitive. A file ending in ".XEGF" or ".Pelnorix" can be
-            ' picked in the dialog but is passed over here without any message.
+            ext = Path.GetExtension(fil).ToLowerInvariant()
+            ' The extension is lower-cased above, so a file ending in ".XEGF" or ".Pelnorix" is
+            ' read the same way as one ending in ".xegf" or ".pelnorix".
             If ext = ".pelnorix" Or ext = ".xegf" Then
 
                 Dim objReader As New System.IO.StreamReader(fil)
