@@ -10,7 +10,10 @@ Partial Public Class TeamSelect
         Dim hometmp As Integer
         Dim colnum As Integer
         ' The row comes from CurrentRow, not e.RowIndex. A double-click on a column header, where
-        ' RowIndex is -1, still acts on whichever row is current.
+        ' RowIndex is -1, is ignored.
+        If e.RowIndex < 0 Then
+            Exit Sub
+        End If
         hometmp = homeoffense.CurrentRow.Index
         colnum = e.ColumnIndex
         ' A name cell holding "" or a single space can't be marked out. VB's And evaluates both
