@@ -26,15 +26,15 @@ Partial Public Class TeamSelect
         OpenFileDialog1.ShowDialog()
         Dim selectedFileName As String = OpenFileDialog1.FileName
         If File.Exists(selectedFileName) Then
-            Dim extension As String = Path.GetExtension(selectedFileName)
+            Dim extension As String = Path.GetExtension(selectedFileName).ToLowerInvariant()
             Dim folder As String = Path.GetDirectoryName(OpenFileDialog1.FileName)
             ' The folder is saved before the extension check and before any parsing. Picking a
             ' file of another type, or one that fails to load, still changes where the dialog
             ' opens next time.
             My.Settings.InitialVisitor = folder
             My.Settings.Save()
-            ' The comparison is case-sensitive. A file ending in ".PELNORIX" falls into the empty
-            ' Else and nothing is shown or reported.
+            ' The extension is lowered first, matching the dialog filter, so a file ending in
+            ' ".PELNORIX" loads the same as one ending in ".pelnorix".
             If extension = ".pelnorix" Then
                 Dim objReader1 As New System.IO.StreamReader(selectedFileName)
 
@@ -927,11 +927,12 @@ Partial Public Class TeamSelect
                     Dim vnottheme As MsgBoxResult = MsgBox("This team does not have any goalies and cannot play a game. Please add a goalie in the Team Editor or Player Trader.", MsgBoxStyle.OkOnly, "PELNORIX Hockey")
                 End If
                 ' The two name labels being visible is the sign that each team loaded and passed
-                ' its checks. A rejected team has already hidden visitorname above. This method
-                ' only ever enables showtime and never disables it, so loading a rejected team
-                ' after a good one leaves showtime as it was.
+                ' its checks. A rejected team has already hidden visitorname above. Showtime is
+                ' disabled otherwise, so loading a rejected team after a good one turns it off.
                 If Me.visitorname.Visible = True And Me.homename.Visible = True Then
                     Me.showtime.Enabled = True
+                Else
+                    Me.showtime.Enabled = False
                 End If
 
             Else
