@@ -351,6 +351,7 @@ Partial Public Class TeamSelect
             ComboBox1.SelectedIndex = 0
             TrackBar1.Value = 5
             Speedticker.Text = "100%"
+            Button5.Enabled = True
         End If
 
         My.Settings.GameorSimLoad = Button10.Text
