@@ -811,10 +811,12 @@ Partial Public Class TeamSelect
                 End If
                 ' homename.Visible acts as the sign that a valid home team is loaded. The
                 ' rejection branches clear it, so showtime is enabled only when both the home and
-                ' the visitor names are showing. A rejected load does not disable showtime if it
+                ' the visitor names are showing. A rejected load disables showtime even if it
                 ' was already on.
                 If visitorname.Visible = True And homename.Visible = True Then
                     showtime.Enabled = True
+                Else
+                    showtime.Enabled = False
                 End If
 
             Else
