@@ -17,10 +17,10 @@ Partial Public Class GameScreen
             Case 3 To 4
                 pxp.Text = rushone & " passes to " & rushtwo & ", who shoots!"
                 ' The previous first assist slides down to second. It is blanked if it matches the
-                ' new first assist, so no player is credited twice.
+                ' new first assist or the shooter, so no player is credited twice.
                 assist2 = assist1
                 assist1 = rushone
-                If assist2 = assist1 Then assist2 = ""
+                If assist2 = assist1 Or assist2 = rushtwo Then assist2 = ""
                 puckcarrier = rushtwo
             Case 5 To 6
                 pxp.Text = rushone & " passes to " & rushthree & ", who shoots!"
