@@ -6,6 +6,7 @@ Partial Public Class TeamSelect
     ''' from the grid's current row, while the column comes from the event.
     ''' </summary>
     Private Sub homedefense_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Homedefense.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim r As Integer = Homedefense.CurrentRow.Index
         Dim c As Integer = e.ColumnIndex
         ' Column 0 toggles a player out of or back into the lineup. Blank names (" " or "") are
@@ -303,6 +304,7 @@ Partial Public Class TeamSelect
     ''' the hgoalie1 to hgoalie3 labels.
     ''' </summary>
     Private Sub homegoalie_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles homegoalie.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim roww As Integer = homegoalie.CurrentRow.Index
         ' An empty goalie slot (" " or "") cannot be marked out, so nothing changes for it.
         If homegoalie.Item(0, roww).Value = " " Or homegoalie.Item(0, roww).Value = "" Then Exit Sub
