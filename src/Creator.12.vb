@@ -23,9 +23,8 @@ Partial Public Class Creator
         OpenFileDialog1.ShowDialog()
         Dim thefilename As String = OpenFileDialog1.FileName
         If System.IO.File.Exists(thefilename) = True Then
-            ' The extension check is case-sensitive, so a file ending in ".PELNORIX" is silently
-            ' ignored.
-            Dim extracts As String = Path.GetExtension(thefilename)
+            ' The extension is lowered first, so a file ending in ".PELNORIX" loads too.
+            Dim extracts As String = Path.GetExtension(thefilename).ToLowerInvariant()
             Select Case extracts
                 Case ".pelnorix"
                     Dim objReader As New System.IO.StreamReader(thefilename)

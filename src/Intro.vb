@@ -115,7 +115,7 @@ Public Class Intro
         OpenFileDialog1.ShowDialog()
         Dim ImportFILE As String = OpenFileDialog1.FileName
         If IO.File.Exists(ImportFILE) Then
-            Dim FileEXT = IO.Path.GetExtension(ImportFILE)
+            Dim FileEXT = IO.Path.GetExtension(ImportFILE).ToLowerInvariant()
             If FileEXT = ".pelnorix" Or FileEXT = ".xegf" Then
                 Dim READER As StreamReader = New StreamReader(ImportFILE)
                 If IO.File.Exists(ImportFILE) Then

@@ -22,14 +22,13 @@ Partial Public Class TeamSelect
         OpenFileDialog2.ShowDialog()
         Dim Fn As String = OpenFileDialog2.FileName
         If IO.File.Exists(Fn) Then
-            Dim strFileExt As String = Path.GetExtension(Fn)
+            Dim strFileExt As String = Path.GetExtension(Fn).ToLowerInvariant()
             Dim strDirectory As String = Path.GetDirectoryName(OpenFileDialog2.FileName)
             ' The folder is remembered and saved before the extension is checked. Picking a file
             ' of another type still moves the next dialog's starting folder.
             My.Settings.InitialHome = strDirectory
             My.Settings.Save()
-            ' This is an ordinal, case-sensitive comparison. A file ending in ".PELNORIX" takes
-            ' the Else branch and loads nothing.
+            ' The extension is lowered above, so a file ending in ".PELNORIX" loads too.
             If strFileExt = ".pelnorix" Then
                 Dim reader As New StreamReader(Fn)
                 If File.Exists(Fn) Then
