@@ -43,6 +43,7 @@ Partial Public Class GameScreen
             End Using
             My.Settings.InitialCSV = Path.GetDirectoryName(savecsvbox.FileName)
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Save")
         End Try
     End Sub
 
