@@ -213,6 +213,7 @@ Partial Public Class PlayerTrader
     ''' becomes the only visitor mark. The row comes from CurrentRow, not from the event arguments.
     ''' </summary>
     Private Sub visitoroffense_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles visitoroffense.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.visitoroffense.CurrentRow.Index
         ' Only column 0 carries the mark, so this comparison is the whole test for an already
         ' marked row.
@@ -250,6 +251,7 @@ Partial Public Class PlayerTrader
         End If
     End Sub
     Private Sub visitordefense_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles visitordefense.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.visitordefense.CurrentRow.Index
         If Me.visitordefense.Item(0, x).Style.SelectionBackColor = Me.visitorname.ForeColor Then
             vClearColors()
@@ -284,6 +286,7 @@ Partial Public Class PlayerTrader
         End If
     End Sub
     Private Sub visitorgoalie_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles visitorgoalie.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.visitorgoalie.CurrentRow.Index
         If Me.visitorgoalie.Item(0, x).Style.SelectionBackColor = Me.visitorname.ForeColor Then
             vClearColors()
@@ -314,6 +317,7 @@ Partial Public Class PlayerTrader
     ''' and turns vpaste off, since a new home pick makes anything copied from home stale.
     ''' </summary>
     Private Sub homeoffense_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles homeoffense.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.homeoffense.CurrentRow.Index
         If Me.homeoffense.Item(0, x).Style.SelectionBackColor = Me.homename.ForeColor Then
             hClearColors()
@@ -342,6 +346,7 @@ Partial Public Class PlayerTrader
     ''' counts as a goalie.
     ''' </summary>
     Private Sub homedefense_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles homedefense.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.homedefense.CurrentRow.Index
         If Me.homedefense.Item(0, x).Style.SelectionBackColor = Me.homename.ForeColor Then
             hClearColors()
@@ -375,6 +380,7 @@ Partial Public Class PlayerTrader
     ''' visitor goalie.
     ''' </summary>
     Private Sub homegoalie_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles homegoalie.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim x As Integer = Me.homegoalie.CurrentRow.Index
         If Me.homegoalie.Item(0, x).Style.SelectionBackColor = Me.homename.ForeColor Then
             hClearColors()

@@ -44,11 +44,11 @@ Partial Public Class TeamSelect
     ''' swap their lines.
     ''' </summary>
     Private Sub visitoroffense_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles visitoroffense.CellDoubleClick
-        VisitorSkaterDoubleClick(visitoroffense, vostatus, visitordefense, e.ColumnIndex)
+        If e.RowIndex >= 0 Then VisitorSkaterDoubleClick(visitoroffense, vostatus, visitordefense, e.ColumnIndex)
     End Sub
 
     Private Sub visitordefense_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles visitordefense.CellDoubleClick
-        VisitorSkaterDoubleClick(visitordefense, vdstatus, visitoroffense, e.ColumnIndex)
+        If e.RowIndex >= 0 Then VisitorSkaterDoubleClick(visitordefense, vdstatus, visitoroffense, e.ColumnIndex)
     End Sub
 
     Private Sub VisitorSkaterDoubleClick(grid As DataGridView, status() As String, other As DataGridView, column As Integer)
@@ -111,6 +111,7 @@ Partial Public Class TeamSelect
     ''' Scratches or restores a visiting goalie, in the grid and on his goalie-panel label.
     ''' </summary>
     Private Sub visitorgoalie_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles visitorgoalie.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Dim roww As Integer = visitorgoalie.CurrentRow.Index
         If visitorgoalie.Item(0, roww).Value = " " Or visitorgoalie.Item(0, roww).Value = "" Then Exit Sub
         Dim style As FontStyle = FontStyle.Bold
