@@ -22,6 +22,7 @@ Public Class IntroTests
         Dim source = Path.Combine(Folder, "pool.xegf")
         Dim aged = Path.Combine(Folder, "pool-aged.xegf")
         File.Delete(aged)
+        File.Delete(aged & "2")
         File.WriteAllLines(source, {"Free Agents,F~A~F,1,x,76,", "--SKATERS--,", "Joe Free,,40,8,5,20,24,FA,AHL,",
                                     "--GOALIES--,", "Sam Stop,G,40,0,35,FA,AHL,,,", "--END--,"})
         UI(Sub()
@@ -32,8 +33,12 @@ Public Class IntroTests
                Assert.Contains("Free Agents", menu.FAFisLoaded.Text)
                Answer(aged, "OK")
                Click(menu.FAFAgerButton)
+               ' Saved a second time without reloading, the file is aged from the loaded one again.
+               Answer(aged & "2", "OK")
+               Click(menu.FAFAgerButton)
            End Sub)
         Assert.Equal({"Free Agents,F~A~F,1,x,76,", "--SKATERS--,", "Joe Free,,40,8,5,20,25,FA,AHL,",
                       "--GOALIES--,", "Sam Stop,G,40,1,36,FA,AHL,,,", "--END--,"}, File.ReadAllLines(aged))
+        Assert.Equal(File.ReadAllLines(aged), File.ReadAllLines(aged & "2"))
     End Sub
 End Class

@@ -68,6 +68,23 @@ Public Class TeamSelectTests
     End Sub
 
     <Fact>
+    Sub AHomeTeamLoadsWhateverItsExtensionsCaseAndARejectedOneTurnsStartOff()
+        UI(Sub()
+               Dim pick = TeamsPicked()
+               Answer(TeamFile("upper.PELNORIX", "Uppers", "UPP"))
+               Click(pick.Button2)
+               Assert.Equal("Uppers", pick.homename.Text)
+               Assert.True(pick.showtime.Enabled)
+               Dim noGoalies = TeamFile("nogoalies.pelnorix", "Empties", "EMP")
+               File.WriteAllText(noGoalies, Text.RegularExpressions.Regex.Replace(File.ReadAllText(noGoalies), "EMP Goalie\w", " "))
+               Answer(noGoalies, "OK")
+               Click(pick.Button2)
+               Assert.False(pick.homename.Visible)
+               Assert.False(pick.showtime.Enabled)
+           End Sub)
+    End Sub
+
+    <Fact>
     Sub MenuReturnsToTheMainMenuAndExitEndsTheProgram()
         UI(Sub()
                Dim pick = TeamsPicked()
