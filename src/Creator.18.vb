@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Data.SqlClient
 Imports System.ComponentModel
 Imports System.Security.Cryptography
-Imports BrasaDex.Module1
+Imports BrasaDex.modGlobals
 
 Partial Public Class Creator
     Inherits System.Windows.Forms.Form

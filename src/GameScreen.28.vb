@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports BrasaDex.Module1
+Imports BrasaDex.modGlobals
 
 Partial Public Class GameScreen
     Inherits Form

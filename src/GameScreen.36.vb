@@ -1,4 +1,4 @@
-Imports BrasaDex.Module1
+Imports BrasaDex.modGlobals
 
 Partial Public Class GameScreen
     Inherits System.Windows.Forms.Form

@@ -458,11 +458,11 @@ Partial Public Class GameScreen
     End Function
 
     ''' <summary>
-    ''' One of the game counters kept in Module1 (such as v3g, h14ppg, vg2sv or hpen1type), by
+    ''' One of the game counters kept in modGlobals (such as v3g, h14ppg, vg2sv or hpen1type), by
     ''' its name.
     ''' </summary>
     Private Function Gamefield(name As String) As FieldInfo
-        Return GetType(Module1).GetField(name, BindingFlags.NonPublic Or BindingFlags.Static)
+        Return GetType(modGlobals).GetField(name, BindingFlags.NonPublic Or BindingFlags.Static)
     End Function
 
     Private Function Addtostat(name As String, amount As Integer) As Integer

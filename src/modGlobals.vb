@@ -2,7 +2,7 @@
 ''' Members of a Module are shared for the life of the process. Each field here holds one game's
 ''' state at a time and keeps its value until something assigns it again.
 ''' </summary>
-Module Module1
+Module modGlobals
     'GLOBAL VARIABLES
     Friend Dice As New Random 'THE MATHEMATICAL ENGINE THAT DRIVES PELNORIX HOCKEY
     Friend totalFileCount As Integer = 0
