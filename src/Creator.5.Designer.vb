@@ -1,4 +1,0 @@
-Partial Class Creator
-    Inherits System.Windows.Forms.Form
-
-End Class
