@@ -929,11 +929,7 @@ Partial Public Class TeamSelect
                 ' The two name labels being visible is the sign that each team loaded and passed
                 ' its checks. A rejected team has already hidden visitorname above. Showtime is
                 ' disabled otherwise, so loading a rejected team after a good one turns it off.
-                If Me.visitorname.Visible = True And Me.homename.Visible = True Then
-                    Me.showtime.Enabled = True
-                Else
-                    Me.showtime.Enabled = False
-                End If
+                Me.showtime.Enabled = Me.visitorname.Visible And Me.homename.Visible
 
             Else
             End If

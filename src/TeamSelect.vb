@@ -812,11 +812,7 @@ Partial Public Class TeamSelect
                 ' rejection branches clear it, so showtime is enabled only when both the home and
                 ' the visitor names are showing. A rejected load disables showtime even if it
                 ' was already on.
-                If visitorname.Visible = True And homename.Visible = True Then
-                    showtime.Enabled = True
-                Else
-                    showtime.Enabled = False
-                End If
+                showtime.Enabled = visitorname.Visible And homename.Visible
 
             Else
                 ' Files with another extension leave the current team untouched, though the saved
