@@ -11,9 +11,7 @@ Partial Public Class TeamSelect
         Dim colnum As Integer
         ' The row comes from CurrentRow, not e.RowIndex. A double-click on a column header, where
         ' RowIndex is -1, is ignored.
-        If e.RowIndex < 0 Then
-            Exit Sub
-        End If
+        If e.RowIndex < 0 Then Exit Sub
         hometmp = homeoffense.CurrentRow.Index
         colnum = e.ColumnIndex
         ' A name cell holding "" or a single space can't be marked out. VB's And evaluates both
