@@ -474,14 +474,17 @@ Partial Public Class PlayerTrader
                     i = i + 1
                 Loop
                 i = 0
-                ' In the "F~A~F" visitor layout every marked defense row is read as a goalie. Its
-                ' ADJ is not defaulted here, so a blank ADJ stays blank and skips the shift below.
+                ' In the "F~A~F" visitor layout every marked defense row is read as a goalie. A
+                ' blank ADJ becomes 2, as in the other paste branches.
                 Do Until i + 1 > visitordefense.RowCount
                     If visitordefense(0, i).Style.SelectionBackColor = visitorname.ForeColor Then
                         vtradedplayer = visitordefense(0, i).Value
                         vtradedGP = visitordefense(2, i).Value
                         vtradedADJ = visitordefense(3, i).Value
                         vtradedAGE = visitordefense(4, i).Value
+                        If vtradedADJ = " " Or vtradedADJ = "" Then
+                            vtradedADJ = 2
+                        End If
 
                     End If
                     i = i + 1
@@ -703,7 +706,7 @@ Partial Public Class PlayerTrader
 
                 Else
                     ' A goalie goes into the marked home goalie row, or else into the first blank
-                    ' defense row with "G" in column 1.
+                    ' goalie row.
                     i = 0
                     Dim blnS As Boolean = True
                     Do Until i + 1 > homegoalie.RowCount
@@ -721,17 +724,17 @@ Partial Public Class PlayerTrader
                     i = 0
                     If blnS Then
                         Do Until i + 1 > homegoalie.RowCount
-                            If homedefense(0, i).Value = "" _
-                    Or homedefense(0, i).Value = " " _
-                    Or homedefense(0, i).Value = "  " _
-                    Or homedefense(0, i).Value = "   " Then
-                                homedefense(0, i).Value = vtradedplayer
-                                homedefense(1, i).Value = "G"
-                                homedefense(2, i).Value = vtradedGP
-                                homedefense(3, i).Value = vtradedADJ
-                                homedefense(4, i).Value = vtradedAGE
+                            If homegoalie(0, i).Value = "" _
+                    Or homegoalie(0, i).Value = " " _
+                    Or homegoalie(0, i).Value = "  " _
+                    Or homegoalie(0, i).Value = "   " Then
+                                homegoalie(0, i).Value = vtradedplayer
+                                homegoalie(1, i).Value = "G"
+                                homegoalie(2, i).Value = vtradedGP
+                                homegoalie(3, i).Value = vtradedADJ
+                                homegoalie(4, i).Value = vtradedAGE
                                 blnS = False
-                                i = homedefense.RowCount
+                                i = homegoalie.RowCount
                             End If
                             i = i + 1
                         Loop

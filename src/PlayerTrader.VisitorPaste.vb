@@ -682,7 +682,7 @@ Partial Public Class PlayerTrader
                     End If
                 Else 'G
                     ' A goalie goes to the marked visitorgoalie row. If none is marked, the
-                    ' blank-name scan below writes into visitordefense.
+                    ' blank-name scan below writes into the first blank visitorgoalie row.
                     i = 0
                     Dim nope As Boolean = True
                     While Not (i + 1) > visitorgoalie.RowCount
@@ -700,14 +700,14 @@ Partial Public Class PlayerTrader
                     i = 0
                     If nope = True Then
                         While Not (i + 1) > visitorgoalie.RowCount
-                            If visitordefense(0, i).Value = "" Or visitordefense(0, i).Value = " " Or visitordefense(0, i).Value = "  " Or visitordefense(0, i).Value = "   " Then
-                                visitordefense(0, i).Value = htradedplayer
-                                visitordefense(1, i).Value = "G"
-                                visitordefense(2, i).Value = htradedGP
-                                visitordefense(3, i).Value = htradedADJ
-                                visitordefense(4, i).Value = htradedAGE
+                            If visitorgoalie(0, i).Value = "" Or visitorgoalie(0, i).Value = " " Or visitorgoalie(0, i).Value = "  " Or visitorgoalie(0, i).Value = "   " Then
+                                visitorgoalie(0, i).Value = htradedplayer
+                                visitorgoalie(1, i).Value = "G"
+                                visitorgoalie(2, i).Value = htradedGP
+                                visitorgoalie(3, i).Value = htradedADJ
+                                visitorgoalie(4, i).Value = htradedAGE
                                 nope = False
-                                i = visitordefense.RowCount
+                                i = visitorgoalie.RowCount
                             End If
                             i = i + 1
                         End While
